@@ -1,0 +1,61 @@
+Partial Class main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents tool_rename_rename As System.Windows.Forms.ToolStripButton
+    Friend WithEvents menu_tab As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents contex_New As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents contex_Open As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents contex_Save As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents contex_SaveAs As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents contex_rename As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents contex_close As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents contex_favourites As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tool_bb As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripLabel2 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents bb_b As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator21 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents bb_i As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bb_u As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator22 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents bb_lines As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bb_quote As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bb_link As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bb_script As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bb_image As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tool_wiki As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripLabel3 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator23 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents w_b As System.Windows.Forms.ToolStripButton
+    Friend WithEvents w_s As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton26 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents w_link As System.Windows.Forms.ToolStripButton
+    Friend WithEvents w_image As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton29 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton30 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton31 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Menu_Tools_Editors As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_Tools_editors_RTF As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_Tools_editors_BBcode As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_Tools_editors_wiki As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripButton32 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton33 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton34 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton35 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton36 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator25 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator24 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents f1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents f2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents f3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents f4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents f5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents f6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents f7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents f8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents f9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents f10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator26 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator27 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator30 As System.Windows.Forms.ToolStripSeparator
+
+End Class

@@ -1,0 +1,55 @@
+Partial Class main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStripSeparator29 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator28 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator31 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tool_undo As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator32 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator34 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Menu_Tools_Display As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_Tools_Display_Normal As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_Tools_Display_OnlyMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_Tools_Display_OnlyToolbar As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_Tools_Display_all As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_Tools_zoom As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_Tools_zoom_Normal As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator33 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Menu_Tools_zoom_in As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_Tools_zoom_out As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_Tools_GetInfo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_Tools_GetInfo_char As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_Tools_GetInfo_lines As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_Tools_Transform As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_Tools_Lowercase As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_Tools_Upercase As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TAB_images As System.Windows.Forms.ImageList
+    Friend WithEvents PageSetupDialog1 As System.Windows.Forms.PageSetupDialog
+    Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
+    Friend WithEvents PrintPreviewDialog1 As System.Windows.Forms.PrintPreviewDialog
+    Friend WithEvents PageSetupDialog2 As System.Windows.Forms.PageSetupDialog
+    Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents Menu_Help_idea As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator35 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Menu_Help_Homapage As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tool_display As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Menu_Tools_Custom_tools As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_Tools_custom_1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_Tools_custom_2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_Tools_custom_3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_Tools_custom_4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_Tools_custom_5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_Tools_Opacity As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_Tools_Opacity_Normal As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator36 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Menu_Tools_Opacity_increse As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_Tools_Opacity_decrese As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ii As System.Windows.Forms.TextBox
+    Friend WithEvents Menu_File_Reload As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_Tabs_New As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_Tabs_Save As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents text_menu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents text_Cut As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents text_copy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents text_paste As System.Windows.Forms.ToolStripMenuItem
+End Class
