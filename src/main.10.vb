@@ -195,7 +195,7 @@ Partial Public Class main
                 If TypeOf (ctrl) Is RichTextBoxPrintCtrl Then
                     ' Font objects are immutable, so a new Font is built with the same family and
                     ' style and only a new size.
-                    ctrl.SelectionFont = New Font(DirectCast(ctrl.SelectionFont.FontFamily, FontFamily), Single.Parse(rtf_size.Text), ctrl.SelectionFont.Style)
+                    ctrl.SelectionFont = New Font(DirectCast(ctrl.SelectionFont.FontFamily, FontFamily), Single.Parse(rtf_size.Text), CType(ctrl.SelectionFont.Style, FontStyle))
                 End If
             Next
         End If

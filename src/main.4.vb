@@ -243,12 +243,12 @@ Partial Public Class main
             .BackgroundGradient_AlphaColor = SystemColors.Window
             .BackgroundGradient_BetaColor = SystemColors.Window
             .BackgroundGradient_Direction = Drawing2D.LinearGradientMode.Horizontal
-            .BorderLines_Color = Color.SlateGray
+            .BorderLines_Color = System.Drawing.Color.SlateGray
             .BorderLines_Style = Drawing2D.DashStyle.Dot
             .BorderLines_Thickness = 1.0!
             .Dock = DockStyle.Left
             .DockSide = LineNumbers_For_RichTextBox.LineNumberDockSide.Left
-            .GridLines_Color = Color.SlateGray
+            .GridLines_Color = System.Drawing.Color.SlateGray
             .GridLines_Style = Drawing2D.DashStyle.Dot
             .GridLines_Thickness = 1.0!
             .LineNrs_Alignment = ContentAlignment.TopRight
@@ -259,7 +259,7 @@ Partial Public Class main
             .LineNrs_Offset = New Size(0, 0)
             .Location = New Point(0, 0)
             .Margin = New Padding(0)
-            .MarginLines_Color = Color.SlateGray
+            .MarginLines_Color = System.Drawing.Color.SlateGray
             .MarginLines_Side = LineNumbers_For_RichTextBox.LineNumberDockSide.Right
             .MarginLines_Style = Drawing2D.DashStyle.Solid
             .MarginLines_Thickness = 1.0!

@@ -391,6 +391,18 @@ Namespace My
                 Me("Ruler") = value
             End Set
         End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://project-site.example/update/")>  _
+        Public Property Update_URL() As String
+            Get
+                Return CType(Me("Update_URL"),String)
+            End Get
+            Set
+                Me("Update_URL") = value
+            End Set
+        End Property
     End Class
 End Namespace
 

@@ -1,0 +1,25 @@
+Imports System.Drawing.Printing
+
+''' <summary>
+''' The editor of every tab: a RichTextBox that can lay its own text out on printed pages.
+''' </summary>
+Public Class RichTextBoxPrintCtrl
+    Inherits RichTextBox
+
+    ''' <summary>
+    ''' Draws the text from charFrom towards charTo into e.MarginBounds, word-wrapped in the box's
+    ''' font, as many whole lines as fit on the page. Returns the index of the first character not
+    ''' printed, which is charTo once everything fitted, so the caller can ask for another page
+    ''' while the result is below charTo.
+    ''' </summary>
+    Public Function Print(ByVal charFrom As Integer, ByVal charTo As Integer, ByVal e As PrintPageEventArgs) As Integer
+        Dim rest As String = Me.Text.Substring(charFrom, charTo - charFrom)
+        Dim fitted As Integer
+        Dim lines As Integer
+        Using format As New StringFormat(StringFormatFlags.LineLimit), brush As New SolidBrush(Me.ForeColor)
+            e.Graphics.MeasureString(rest, Me.Font, New SizeF(e.MarginBounds.Width, e.MarginBounds.Height), format, fitted, lines)
+            e.Graphics.DrawString(rest.Substring(0, fitted), Me.Font, brush, e.MarginBounds, format)
+        End Using
+        Return charFrom + fitted
+    End Function
+End Class
