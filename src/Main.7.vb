@@ -455,6 +455,9 @@ Partial Public Class main
     Private Sub Menu_undo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_Edit_Undo.Click
         Undo()
     End Sub
+    Private Sub Menu_redo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_Edit_Redo.Click
+        Redo()
+    End Sub
 
     Private Sub OrganizeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_Favourites_Organize.Click
         ' The favourites tab is toggled: open it if it is absent, otherwise save the list and

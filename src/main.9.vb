@@ -392,7 +392,7 @@ Partial Public Class main
         selecttab(8)
     End Sub
     Private Sub EToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EToolStripMenuItem.Click
-
+        Me.Visible = Not Me.Visible
     End Sub
     Private Sub OpenToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tray_open.Click
         open()
@@ -416,13 +416,11 @@ Partial Public Class main
         ' visibility until changed elsewhere.
         For Each Txt As Object In Cpanel.SelectedTab.Controls
             If TypeOf (Txt) Is LineNumbers_For_RichTextBox Then
-                ' The setting works inverted: Ruler True hides the line numbers and Ruler False
-                ' shows them.
                 If My.Settings.Ruler = True Then
-                    Txt.visible = False
+                    Txt.visible = True
                 Else
                     If My.Settings.Ruler = False Then
-                        Txt.visible = True
+                        Txt.visible = False
                     End If
                 End If
             End If

@@ -11,15 +11,19 @@ Public MustInherit Class Harness
     Implements IDisposable
 
     Const ShellFolders As String = "Software\Microsoft\Windows\CurrentVersion\Explorer\Shell Folders"
+    Protected Shared ReadOnly Repo As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."))
     Protected ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "notepadx-" & Guid.NewGuid().ToString("N"))
     Private ReadOnly oldAppData As Object
     Private loaded As main
 
     Protected Sub New()
         Directory.CreateDirectory(Root)
-        Dim key As RegistryKey = Registry.CurrentUser.CreateSubKey(ShellFolders)
-        oldAppData = key.GetValue("AppData")
-        key.SetValue("AppData", Root)
+        ' Mono's file dialogs start on the desktop folder and stop to complain when it is missing.
+        Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory))
+        Using key As RegistryKey = Registry.CurrentUser.CreateSubKey(ShellFolders)
+            oldAppData = key.GetValue("AppData")
+            key.SetValue("AppData", Root)
+        End Using
         Settings.Reset()
         main.langID.Clear()
     End Sub
@@ -71,18 +75,51 @@ Public MustInherit Class Harness
         GetType(main).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(Form, value)
     End Sub
 
+    Protected Shared Function WaitFor(ByVal done As Func(Of Boolean), ByVal seconds As Integer) As Boolean
+        Dim until As Date = Date.Now.AddSeconds(seconds)
+        While Not done() AndAlso Date.Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(100)
+        End While
+        Return done()
+    End Function
+
+    ''' <summary>Serves folder on 127.0.0.1 as the update server stand-in does; returns its address.</summary>
+    Protected Function Serve(ByVal folder As String) As String
+        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        probe.Start()
+        Dim port As Integer = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
+        probe.Stop()
+        server = Process.Start(New ProcessStartInfo("python3", "-m http.server " & port & " --bind 127.0.0.1 --directory """ & folder & """") With {.UseShellExecute = False, .RedirectStandardError = True})
+        Dim address As String = "http://127.0.0.1:" & port & "/"
+        WaitFor(Function()
+                    Try
+                        Using c As New Net.WebClient
+                            c.DownloadString(address)
+                        End Using
+                        Return True
+                    Catch ex As Net.WebException
+                        Return False
+                    End Try
+                End Function, 20)
+        Return address
+    End Function
+    Private server As Process
+
     Public Sub Dispose() Implements IDisposable.Dispose
+        If server IsNot Nothing Then server.Kill()
         If loaded IsNot Nothing AndAlso Not loaded.IsDisposed Then
             Using New Prompts(DialogResult.No)
                 loaded.Close()
             End Using
             loaded.Dispose()
         End If
-        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            f.Dispose()
-        Next
-        Dim key As RegistryKey = Registry.CurrentUser.CreateSubKey(ShellFolders)
-        If oldAppData Is Nothing Then key.DeleteValue("AppData", False) Else key.SetValue("AppData", oldAppData)
+        Notepad_X.My.MyProject.Forms.Options = Nothing
+        Notepad_X.My.MyProject.Forms.About = Nothing
+        Notepad_X.My.MyProject.Forms.UpdateV = Nothing
+        Using key As RegistryKey = Registry.CurrentUser.CreateSubKey(ShellFolders)
+            If oldAppData Is Nothing Then key.DeleteValue("AppData", False) Else key.SetValue("AppData", oldAppData)
+        End Using
         Settings.Reset()
         Try
             Directory.Delete(Root, True)
@@ -94,13 +131,15 @@ End Class
 ''' <summary>
 ''' Answers the modal windows that a step opens, as a user would: a message box gets the next of
 ''' the queued answers (No once they run out) and its text is kept in Seen; a file dialog gets
-''' FileName typed in and its Open/Save button clicked; any other dialog is closed with OK.
+''' FileName typed in and its Open/Save button clicked; any other dialog is handed to OnForm
+''' and then closed with OK.
 ''' </summary>
 Public Class Prompts
     Implements IDisposable
 
     Public ReadOnly Seen As New List(Of String)
     Public FileName As String
+    Public OnForm As Action(Of Form)
     Private ReadOnly answers As Queue(Of DialogResult)
     Private ReadOnly handled As New HashSet(Of Form)
     Private WithEvents clock As New Timer With {.Interval = 50}
@@ -110,7 +149,7 @@ Public Class Prompts
         clock.Start()
     End Sub
 
-    Private Shared Function Field(ByVal owner As Object, ByVal name As String) As Object
+    Public Shared Function Field(ByVal owner As Object, ByVal name As String) As Object
         Dim t As Type = owner.GetType()
         While t IsNot Nothing
             Dim f As FieldInfo = t.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance)
@@ -124,14 +163,19 @@ Public Class Prompts
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If Not f.Visible OrElse Not f.Modal OrElse handled.Contains(f) Then Continue For
             handled.Add(f)
+            Dim dialog As Object = Field(f, "owner")
             If f.GetType().Name = "MessageBoxForm" Then
                 Seen.Add(CStr(Field(f, "msgbox_text")))
                 f.DialogResult = If(answers.Count > 0, answers.Dequeue(), DialogResult.No)
-            ElseIf Field(f, "fileNameComboBox") IsNot Nothing Then
-                CType(Field(f, "fileNameComboBox"), Control).Text = FileName
-                CType(Field(f, "openSaveButton"), Button).PerformClick()
+            ElseIf TypeOf dialog Is FileDialog Then
+                CType(Field(dialog, "fileNameComboBox"), Control).Text = FileName
+                CType(Field(dialog, "openSaveButton"), Button).PerformClick()
             Else
-                f.DialogResult = DialogResult.OK
+                ' Run after this tick, so that a dialog which the step opens is answered too.
+                f.BeginInvoke(New MethodInvoker(Sub()
+                                                    If OnForm IsNot Nothing Then OnForm(f)
+                                                    f.DialogResult = DialogResult.OK
+                                                End Sub))
             End If
         Next
     End Sub

@@ -1,4 +1,6 @@
-''' <summary>One test for each job of JOBS.md, driven through the main form's own menus.</summary>
+Imports Microsoft.Win32
+
+''' <summary>One test for each job of JOBS.md, driven through the main form's own menus and bars.</summary>
 Public Class JobTests
     Inherits Harness
 
@@ -9,5 +11,488 @@ Public Class JobTests
         Assert.Equal("Document 1 - Notepad X 0.8.6", Form.Text)
         Assert.True(Directory.Exists(AppData))
         Assert.Equal("", Editor().Text)
+    End Sub
+
+    <Fact>
+    Public Sub Job02_FileOnTheCommandLineOpensInATab()
+        Dim folder As String = Path.Combine(Root, "my notes")
+        Directory.CreateDirectory(folder)
+        Dim file As String = Path.Combine(folder, "some file.txt")
+        IO.File.WriteAllText(file, "from the command line")
+        Dim exe As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Notepad X.exe")
+        Dim run As Process = Process.Start(New ProcessStartInfo("mono", """" & exe & """ """ & file & """") With {.UseShellExecute = False, .RedirectStandardError = True, .RedirectStandardOutput = True})
+        Try
+            Assert.True(WaitFor(Function()
+                                    Dim find As Process = Process.Start(New ProcessStartInfo("xdotool", "search --name ""^some file.txt - Notepad X 0.8.6$""") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                                    find.WaitForExit()
+                                    Return find.ExitCode = 0
+                                End Function, 60))
+        Finally
+            If Not run.HasExited Then run.Kill() Else Console.WriteLine(run.StandardOutput.ReadToEnd() & run.StandardError.ReadToEnd())
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Job03_NewTabHasAnEditorAndLineNumbers()
+        Settings.Ruler = True
+        Form.Menu_File_New.PerformClick()
+        Assert.Equal(2, Form.Cpanel.TabCount)
+        Assert.Equal("Document 2", Form.Cpanel.SelectedTab.Text)
+        Assert.Single(Form.Cpanel.SelectedTab.Controls.OfType(Of RichTextBoxPrintCtrl)())
+        Assert.Same(Editor(), Form.Cpanel.SelectedTab.Controls.OfType(Of LineNumbers_For_RichTextBox)().Single().ParentRichTextBox)
+    End Sub
+
+    <Fact>
+    Public Sub Job04_OpenPutsEachFileInItsOwnTab()
+        Dim plain As String = NewFile("plain.txt", "plain text")
+        Dim rich As String = NewFile("rich.rtf", "{\rtf1\ansi {\b bold} words}")
+        Using p As New Prompts() With {.FileName = """" & plain & """ """ & rich & """"}
+            Form.Menu_File_Open.PerformClick()
+        End Using
+        Assert.Equal(3, Form.Cpanel.TabCount)
+        Dim names As String() = Form.Cpanel.TabPages.Cast(Of TabPage)().Select(Function(t) t.Text).ToArray()
+        Assert.Contains("plain.txt", names)
+        Assert.Contains("rich.rtf", names)
+        Form.Cpanel.SelectTab(Array.IndexOf(names, "rich.rtf"))
+        Assert.Equal("bold words", Editor().Text.Trim())
+        Assert.True(Editor().SelectionFont.Bold OrElse Editor().Rtf.Contains("\b"))
+        Assert.Equal(rich, TabPath())
+        Assert.Contains(plain, {Settings.Rec_1, Settings.Rec_2})
+    End Sub
+
+    <Fact>
+    Public Sub Job05_ReloadReadsTheFileAgain()
+        Dim file As String = NewFile("a.txt", "first")
+        Settings.Rec_1 = file
+        Form.r1.PerformClick()
+        IO.File.WriteAllText(file, "second")
+        Form.Menu_File_Reload.PerformClick()
+        Assert.Equal("second", Editor().Text)
+    End Sub
+
+    <Fact>
+    Public Sub Job06_SaveWritesToTheTabsPath()
+        Dim file As String = NewFile("a.txt", "first")
+        Settings.Rec_1 = file
+        Form.r1.PerformClick()
+        Editor().Text = "changed"
+        Assert.Equal("a.txt*", Form.Cpanel.SelectedTab.Text)
+        Form.Menu_File_Save.PerformClick()
+        Assert.Equal("changed", IO.File.ReadAllText(file))
+        Assert.Equal("a.txt", Form.Cpanel.SelectedTab.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Job07_SaveAsWritesAndRenamesTheTab()
+        Editor().Text = "new text"
+        Dim file As String = Path.Combine(Root, "saved.txt")
+        Using p As New Prompts() With {.FileName = file}
+            Form.Menu_File_Save_As.PerformClick()
+        End Using
+        Assert.Equal("new text", IO.File.ReadAllText(file))
+        Assert.Equal("saved.txt", Form.Cpanel.SelectedTab.Text)
+        Assert.Equal(file, TabPath())
+        Assert.Equal(file, Settings.Rec_1)
+    End Sub
+
+    <Fact>
+    Public Sub Job08_RecentOpensAndClears()
+        Settings.Rec_1 = NewFile("recent.txt", "again")
+        Assert.True(Form.r1.Available)
+        Form.r1.PerformClick()
+        Assert.Equal("recent.txt", Form.Cpanel.SelectedTab.Text)
+        Assert.Equal("again", Editor().Text)
+        Form.Menu_File_Clear.PerformClick()
+        Assert.Equal("", Settings.Rec_1)
+        Assert.False(Form.r1.Available)
+    End Sub
+
+    <Fact>
+    Public Sub Job09_PrintAndPreviewLayOutPages()
+        Editor().Text = String.Join(vbLf, Enumerable.Range(1, 150).Select(Function(i) "line " & i))
+        Dim pages As Integer
+        AddHandler Form.PrintDocument1.PrintPage, Sub(s, e) pages += 1
+        Dim pdf As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Dim before As Integer = If(Directory.Exists(pdf), Directory.GetFiles(pdf, "*.pdf").Length, 0)
+        Using New Prompts()
+            Form.Menu_File_Print.PerformClick()
+        End Using
+        Assert.True(pages >= 3)
+        Assert.True(WaitFor(Function() Directory.Exists(pdf) AndAlso Directory.GetFiles(pdf, "*.pdf").Length > before, 60))
+        Dim printed As Integer = pages
+        Using New Prompts()
+            Form.Menu_File_Preview.PerformClick()
+        End Using
+        Assert.True(pages >= printed * 2)
+    End Sub
+
+    <Fact>
+    Public Sub Job10_ExitClosesTabsAndWritesSettings()
+        Editor().Text = "unsaved"
+        Using p As New Prompts(DialogResult.No)
+            Form.Menu_File_Exit.PerformClick()
+            Assert.Equal({"Do you want to save ?"}, p.Seen)
+        End Using
+        Assert.True(Form.IsDisposed)
+        Dim xml As New Xml.XmlDocument()
+        xml.Load(AppData & "Notepad.xml")
+        Assert.Equal(CStr(Settings.Size_W), xml.SelectSingleNode("Options/General/Size_W").InnerText)
+    End Sub
+
+    <Fact>
+    Public Sub Job11_UndoAndRedo()
+        Editor().SelectedText = "typed"
+        Form.Menu_Edit_Undo.PerformClick()
+        Assert.Equal("", Editor().Text)
+        Form.Menu_Edit_Redo.PerformClick()
+        Assert.Equal("typed", Editor().Text)
+    End Sub
+
+    <Fact>
+    Public Sub Job12_CutCopyPasteSelectAll()
+        Editor().Text = "clip"
+        Form.Menu_Edit_SelectAll.PerformClick()
+        Assert.Equal("clip", Editor().SelectedText)
+        Form.Menu_Edit_Copy.PerformClick()
+        Form.Menu_File_New.PerformClick()
+        Form.Menu_Edit_Paste.PerformClick()
+        Assert.Equal("clip", Editor().Text.TrimEnd())
+        Form.text_selectall.PerformClick()
+        Form.Menu_Edit_Cut.PerformClick()
+        Assert.Equal("", Editor().Text)
+    End Sub
+
+    <Fact>
+    Public Sub Job13_FindAndFindNext()
+        Editor().Text = "abc ABC abc"
+        Form.Menu_Edit_Find.PerformClick()
+        Assert.True(Form.tool_find.Visible)
+        Form.tool_find_text.Text = "Abc"
+        Form.tool_find_find.PerformClick()
+        Assert.Equal(0, Editor().SelectionStart)
+        Assert.Equal(3, Editor().SelectionLength)
+        Form.tool_find_next.PerformClick()
+        Assert.Equal(4, Editor().SelectionStart)
+        Form.tool_find_next.PerformClick()
+        Assert.Equal(8, Editor().SelectionStart)
+    End Sub
+
+    <Fact>
+    Public Sub Job14_ReplaceEveryOccurrence()
+        Editor().Text = "a-b-a"
+        Form.Menu_Edit_Replace.PerformClick()
+        Form.tool_replace_original.Text = "a"
+        Form.tool_replace_new.Text = "xy"
+        Form.tool_replace_replace.PerformClick()
+        Assert.Equal("xy-b-xy", Editor().Text)
+    End Sub
+
+    <Fact>
+    Public Sub Job15_RenameTab()
+        Form.Menu_Tabs_Rename.PerformClick()
+        Assert.Equal("Document 1", Form.tool_rename_name.Text)
+        Form.tool_rename_name.Text = "notes"
+        Form.tool_rename_rename.PerformClick()
+        Assert.Equal("notes", Form.Cpanel.SelectedTab.Text)
+        Assert.Equal("notes - Notepad X 0.8.6", Form.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Job16_CloseTabAsksOnlyWhenChanged()
+        Form.Menu_File_New.PerformClick()
+        Form.Menu_Tabs_Close.PerformClick()
+        Assert.Equal(1, Form.Cpanel.TabCount)
+        Form.Menu_File_New.PerformClick()
+        Editor().Text = "keep"
+        Using p As New Prompts(DialogResult.Cancel, DialogResult.No)
+            Form.Menu_Tabs_Close.PerformClick()
+            Assert.Equal(2, Form.Cpanel.TabCount)
+            Form.Menu_Tabs_Close.PerformClick()
+            Assert.Equal(2, p.Seen.Count)
+        End Using
+        Assert.Equal(1, Form.Cpanel.TabCount)
+    End Sub
+
+    <Fact>
+    Public Sub Job17_CloseAllLeavesOneEmptyTab()
+        Editor().Text = "one"
+        Form.Menu_File_New.PerformClick()
+        Editor().Text = "two"
+        Form.Menu_File_New.PerformClick()
+        Using p As New Prompts(DialogResult.No, DialogResult.No)
+            Form.Menu_Tabs_Close_All.PerformClick()
+            Assert.Equal(2, p.Seen.Count)
+        End Using
+        Assert.Equal(1, Form.Cpanel.TabCount)
+        Assert.Equal("", Editor().Text)
+    End Sub
+
+    <Fact>
+    Public Sub Job18_SwitchTabs()
+        Form.Menu_File_New.PerformClick()
+        Form.Menu_File_New.PerformClick()
+        Form.s_1.PerformClick()
+        Assert.Equal(0, Form.Cpanel.SelectedIndex)
+        Form.Menu_Tabs_Next.PerformClick()
+        Assert.Equal(1, Form.Cpanel.SelectedIndex)
+        Form.s_3.PerformClick()
+        Form.Menu_Tabs_Next.PerformClick()
+        Assert.Equal(2, Form.Cpanel.SelectedIndex)
+        Form.Menu_Tabs_Pre.PerformClick()
+        Assert.Equal(1, Form.Cpanel.SelectedIndex)
+        Form.s_9.PerformClick()
+        Assert.Equal(1, Form.Cpanel.SelectedIndex)
+    End Sub
+
+    <Fact>
+    Public Sub Job19_LineNumbersFollowTheLinesAndTheRulerMenu()
+        Settings.Ruler = True
+        Dim ruler As LineNumbers_For_RichTextBox = Form.Cpanel.SelectedTab.Controls.OfType(Of LineNumbers_For_RichTextBox)().Single()
+        Editor().Text = String.Join(vbLf, Enumerable.Range(1, 9))
+        Dim narrow As Integer = ruler.Width
+        Editor().Text = String.Join(vbLf, Enumerable.Range(1, 120))
+        Assert.True(ruler.Width > narrow)
+        Using shot As New Bitmap(ruler.Width, ruler.Height)
+            ruler.DrawToBitmap(shot, New Rectangle(0, 0, ruler.Width, ruler.Height))
+            Assert.Contains(Enumerable.Range(2, ruler.Width - 4), Function(x) Enumerable.Range(2, 12).Any(Function(y) shot.GetPixel(x, y).GetBrightness() < 0.3))
+        End Using
+        Form.Menu_Tabs_Show.PerformClick()
+        Assert.False(ruler.Visible)
+        Form.Menu_Tabs_Show.PerformClick()
+        Assert.True(ruler.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub Job20_AddToFavouritesAndOpenOne()
+        Settings.Rec_1 = NewFile("fav.txt", "favourite")
+        Form.r1.PerformClick()
+        Form.Menu_Favourites_Addtofav.PerformClick()
+        Assert.Equal(TabPath(), Settings.Fav_1)
+        Assert.True(Form.f1.Available)
+        Form.f1.PerformClick()
+        Assert.Equal(3, Form.Cpanel.TabCount)
+        Assert.Equal("favourite", Editor().Text)
+    End Sub
+
+    <Fact>
+    Public Sub Job21_OrganizeFavourites()
+        Settings.Fav_1 = NewFile("one.txt", "1")
+        Settings.Fav_2 = NewFile("two.txt", "2")
+        Form.Menu_Favourites_Organize.PerformClick()
+        Dim tab As TabPage = Form.Cpanel.SelectedTab
+        Assert.Equal("Favourites", tab.Text)
+        Dim list As ListBox = tab.Controls.OfType(Of ListBox)().Single()
+        Assert.Equal({Settings.Fav_1, Settings.Fav_2}, list.Items.Cast(Of String)().ToArray())
+        list.SelectedIndex = 0
+        tab.Controls.OfType(Of Button)().Single(Function(b) b.Text = "Remove").PerformClick()
+        tab.Controls.OfType(Of Button)().Single(Function(b) b.Text = "Save").PerformClick()
+        Assert.Equal(Path.Combine(Root, "two.txt"), Settings.Fav_1)
+        Assert.False(Form.Cpanel.TabPages.Contains(tab))
+    End Sub
+
+    <Fact>
+    Public Sub Job22_SettingsAreStoredAndApplied()
+        Using p As New Prompts() With {.OnForm = Sub(f)
+                                                     Dim o As Options = CType(f, Options)
+                                                     o.En_URL.Checked = True
+                                                     o.En_tray.Checked = False
+                                                     o.Color_Custom_Op.Checked = True
+                                                     o.Color_Custom.BackColor = Color.FromArgb(10, 20, 30)
+                                                 End Sub}
+            Form.Menu_Tools_Settings.PerformClick()
+        End Using
+        Assert.True(Settings.opt_showlinks)
+        Assert.False(Settings.opt_tray)
+        Assert.Equal("10;20;30", Settings.Color_Background)
+        Form.Menu_File_New.PerformClick()
+        Assert.Equal(Color.FromArgb(10, 20, 30).ToArgb(), Editor().BackColor.ToArgb())
+        Assert.True(Editor().DetectUrls)
+    End Sub
+
+    <Fact>
+    Public Sub Job23_FileAssociationsGoToTheRegistry()
+        Using p As New Prompts() With {.OnForm = Sub(f)
+                                                     Dim o As Options = CType(f, Options)
+                                                     Dim page As Control = o.ext_add
+                                                     Do Until TypeOf page Is TabPage
+                                                         page = page.Parent
+                                                     Loop
+                                                     CType(page.Parent, TabControl).SelectedTab = CType(page, TabPage)
+                                                     o.newExt.Text = ".npxtest"
+                                                     o.ext_add.PerformClick()
+                                                     o.ext_save.PerformClick()
+                                                 End Sub}
+            Form.Menu_Tools_Settings.PerformClick()
+        End Using
+        Try
+            Assert.Equal("NotepadX.exe", Registry.ClassesRoot.OpenSubKey(".npxtest").GetValue(""))
+            Assert.Contains("Notepad X.exe", CStr(Registry.ClassesRoot.OpenSubKey("NotepadX.exe\shell\open\command").GetValue("")))
+        Finally
+            Registry.ClassesRoot.DeleteSubKeyTree(".npxtest", False)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Job24_TranslationFromAFile()
+        Dim file As String = Language.Write(Path.Combine(Root, "test.nxt"))
+        Using p As New Prompts() With {.FileName = file, .OnForm = Sub(f) CType(f, Options)._br.PerformClick()}
+            Form.Menu_Tools_Settings.PerformClick()
+        End Using
+        Assert.Equal(file, Settings.Language)
+        Assert.Equal("xFile", Form.Menu_File.Text)
+        Assert.Equal("xNew", Form.tool_new.Text)
+        Dim about As String = Nothing
+        Using p As New Prompts() With {.OnForm = Sub(f) about = CType(f, About)._donate.Text}
+            Form.Menu_Help_about.PerformClick()
+        End Using
+        Assert.Equal("xDonate", about)
+        Form.Menu_Favourites_Organize.PerformClick()
+        Assert.Equal("xFavourites", Form.Cpanel.SelectedTab.Text)
+        Form.Menu_Favourites_Organize.PerformClick()
+        Editor().Text = "changed"
+        Using p As New Prompts(DialogResult.Cancel, DialogResult.No)
+            Form.Menu_Tabs_Close.PerformClick()
+            Form.Menu_Help_update.PerformClick()
+            Assert.Equal({"xDoyouwanttosave", "xApplicationWillCheckForOnlineUpdateWantToContinueApplication"}, p.Seen)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Job25_RichTextToolbar()
+        Assert.True(Form.tool_rtf.Visible)
+        Form.Menu_Tools_editors_RTF.PerformClick()
+        Assert.False(Form.tool_rtf.Visible)
+        Editor().Text = "hello world"
+        Editor().Select(0, 5)
+        Form.rtf_bold.PerformClick()
+        Form.rtf_center.PerformClick()
+        Form.rtf_size.Text = "20"
+        Editor().Select(6, 5)
+        Assert.False(Form.rtf_bold.Checked)
+        Editor().Select(0, 5)
+        Assert.True(Editor().SelectionFont.Bold)
+        Assert.Equal(20.0F, Editor().SelectionFont.SizeInPoints)
+        Assert.Equal(HorizontalAlignment.Center, Editor().SelectionAlignment)
+        Assert.True(Form.rtf_bold.Checked)
+        Assert.True(Form.rtf_center.Checked)
+    End Sub
+
+    <Fact>
+    Public Sub Job26_BBCodeToolbar()
+        Form.Menu_Tools_editors_BBcode.PerformClick()
+        Assert.True(Form.tool_bb.Visible)
+        Editor().Text = "hi"
+        Form.Menu_Edit_SelectAll.PerformClick()
+        Form.bb_b.PerformClick()
+        Assert.Equal("[b]hi[/b]", Editor().Text)
+        Form.Menu_Edit_SelectAll.PerformClick()
+        Form.bb_link.PerformClick()
+        Assert.Equal("[url][b]hi[/b][/url]", Editor().Text)
+    End Sub
+
+    <Fact>
+    Public Sub Job27_DisplayModes()
+        Form.Menu_Tools_Display_OnlyMenu.PerformClick()
+        Assert.False(Form.main_toolbox.Visible)
+        Form.Menu_Tools_Display_OnlyToolbar.PerformClick()
+        Assert.False(Form.main_menu.Visible)
+        Assert.True(Form.tool_display.Visible)
+        Form.tool_display.PerformClick()
+        Assert.True(Form.main_menu.Visible)
+        Assert.False(Form.main_toolbox.Visible)
+        Form.Menu_Tools_Display_all.PerformClick()
+        Assert.True(Form.main_toolbox.Visible AndAlso Form.tool_rtf.Visible)
+        Form.Menu_Tools_Display_Normal.PerformClick()
+        Assert.False(Form.tool_rtf.Visible)
+        Assert.True(Form.main_toolbox.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub Job28_LowerAndUpperCase()
+        Editor().Text = "Hello World"
+        Form.Menu_Tools_Lowercase.PerformClick()
+        Assert.Equal("hello world", Editor().Text)
+        Form.Menu_Tools_Upercase.PerformClick()
+        Assert.Equal("HELLO WORLD", Editor().Text)
+    End Sub
+
+    <Fact>
+    Public Sub Job29_Zoom()
+        Form.Menu_Tools_zoom_in.PerformClick()
+        Assert.Equal(1.25F, Editor().ZoomFactor)
+        Form.Menu_Tools_zoom_out.PerformClick()
+        Form.Menu_Tools_zoom_out.PerformClick()
+        Assert.Equal(0.75F, Editor().ZoomFactor)
+        Form.Menu_Tools_zoom_Normal.PerformClick()
+        Assert.Equal(1.0F, Editor().ZoomFactor)
+    End Sub
+
+    <Fact>
+    Public Sub Job30_Opacity()
+        Form.Menu_Tools_Opacity_decrese.PerformClick()
+        Assert.Equal(0.75, Form.Opacity, 2)
+        Form.Menu_Tools_Opacity_increse.PerformClick()
+        Assert.Equal(1.0, Form.Opacity, 2)
+        Form.Menu_Tools_Opacity_decrese.PerformClick()
+        Form.Menu_Tools_Opacity_Normal.PerformClick()
+        Assert.Equal(1.0, Form.Opacity, 2)
+    End Sub
+
+    <Fact>
+    Public Sub Job31_HelpShowsItsMessageAndTheLinksStayQuiet()
+        ' Mono 6.8 hands no address to a browser (its ShellExecute never reaches xdg-open), so the
+        ' links can only be seen to fail quietly, as the code means them to.
+        Using p As New Prompts()
+            Form.Menu_Help_Help.PerformClick()
+            Form.Menu_Help_Homapage.PerformClick()
+            Form.Menu_Help_idea.PerformClick()
+            Form.Menu_Help_bug.PerformClick()
+            Assert.StartsWith("Help documents are not yet ready", p.Seen.Single())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Job32_AboutDialog()
+        Dim animated As Boolean
+        Using p As New Prompts() With {.OnForm = Sub(f) animated = CType(f, About).TEXTeffect.Enabled AndAlso f.Visible}
+            Form.tool_info.PerformClick()
+        End Using
+        Assert.True(animated)
+    End Sub
+
+    <Fact>
+    Public Sub Job33_UpdateDownloadsAndOffersInstall()
+        Dim loaded As main = Form
+        Settings.Update_URL = Serve(Path.Combine(Repo, "stubs", "update"))
+        Using p As New Prompts(DialogResult.Yes, DialogResult.Yes)
+            Form.Menu_Help_update.PerformClick()
+            Assert.Equal(2, p.Seen.Count)
+        End Using
+        Dim update As UpdateV = Notepad_X.My.MyProject.Forms.UpdateV
+        Assert.True(update.Visible)
+        Assert.Equal("Downloading update", update._state.Text)
+        Assert.True(update._install.Enabled)
+        Assert.Equal(IO.File.ReadAllText(Path.Combine(Repo, "stubs", "update", "update.exe")), IO.File.ReadAllText(AppData & "update.exe"))
+    End Sub
+
+    <Fact>
+    Public Sub Job34_DroppedFilesOpen()
+        Dim file As String = NewFile("dropped.txt", "dropped text")
+        Dim drop As New DragEventArgs(New DataObject(DataFormats.FileDrop, {file}), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)
+        GetType(Control).GetMethod("OnDragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Form.Cpanel, {drop})
+        Assert.Equal(2, Form.Cpanel.TabCount)
+        Assert.Equal("dropped.txt", Form.Cpanel.SelectedTab.Text)
+        Assert.Equal("dropped text", Editor().Text)
+    End Sub
+
+    <Fact>
+    Public Sub Job35_TrayIconMenu()
+        Assert.True(Form.trayIcon.Visible)
+        Form.EToolStripMenuItem.PerformClick()
+        Assert.False(Form.Visible)
+        Form.EToolStripMenuItem.PerformClick()
+        Assert.True(Form.Visible)
+        Form.tray_new.PerformClick()
+        Assert.Equal(2, Form.Cpanel.TabCount)
     End Sub
 End Class
