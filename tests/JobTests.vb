@@ -350,10 +350,14 @@ Public Class JobTests
         Assert.Equal("xFavourites", Form.Cpanel.SelectedTab.Text)
         Form.Menu_Favourites_Organize.PerformClick()
         Editor().Text = "changed"
-        Using p As New Prompts(DialogResult.Cancel, DialogResult.No)
+        Dim server As String = Path.Combine(Root, "server")
+        Directory.CreateDirectory(server)
+        IO.File.WriteAllText(Path.Combine(server, "version.txt"), "0.8.6")
+        Settings.Update_URL = Serve(server)
+        Using p As New Prompts(DialogResult.Cancel, DialogResult.Yes)
             Form.Menu_Tabs_Close.PerformClick()
             Form.Menu_Help_update.PerformClick()
-            Assert.Equal({"xDoyouwanttosave", "xApplicationWillCheckForOnlineUpdateWantToContinueApplication"}, p.Seen)
+            Assert.Equal({"xDoyouwanttosave", "xApplicationWillCheckForOnlineUpdateWantToContinueApplication", "xYourVersionIsUpdated"}, p.Seen)
         End Using
     End Sub
 
