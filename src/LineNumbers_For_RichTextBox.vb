@@ -110,19 +110,20 @@ Public Class LineNumbers_For_RichTextBox
     End Function
 
     ''' <summary>
-    ''' The text shown for line number nr, padded with zeroes to the width of the last number when
-    ''' LineNrs_LeadingZeroes is on.
+    ''' The text shown for line number nr, padded with zeroes to the width of the last number, count,
+    ''' when LineNrs_LeadingZeroes is on.
     ''' </summary>
-    Private Function LineNr(ByVal nr As Integer) As String
+    Private Function LineNr(ByVal nr As Integer, ByVal count As Integer) As String
         Dim format As String = If(LineNrs_AsHexadecimal, "X", "D")
-        If LineNrs_LeadingZeroes Then format &= LineCount().ToString(format).Length
+        If LineNrs_LeadingZeroes Then format &= count.ToString(format).Length
         Return nr.ToString(format)
     End Function
 
     Private Sub Follow(ByVal sender As Object, ByVal e As EventArgs) Handles rtb.VScroll, rtb.TextChanged, rtb.Resize, rtb.FontChanged
         If rtb Is Nothing Then Return
         If auto_sizing Then
-            Width = TextRenderer.MeasureText(LineCount().ToString(If(LineNrs_AsHexadecimal, "X", "D")), rtb.Font).Width +
+            Dim count As Integer = LineCount()
+            Width = TextRenderer.MeasureText(LineNr(count, count), rtb.Font).Width +
                     Padding.Horizontal + CInt(Math.Ceiling(MarginLines_Thickness)) + LineNrs_Offset.Width
         End If
         Invalidate()
@@ -166,7 +167,7 @@ Public Class LineNumbers_For_RichTextBox
                     If Show_LineNrs Then
                         Dim place As Rectangle = item
                         place.Offset(LineNrs_Offset.Width, LineNrs_Offset.Height)
-                        g.DrawString(LineNr(line + 1), rtb.Font, brush, place, format)
+                        g.DrawString(LineNr(line + 1, count), rtb.Font, brush, place, format)
                     End If
                     If Show_GridLines Then g.DrawLine(grid, area.Left, bottom - 1, area.Right, bottom - 1)
                     top = bottom

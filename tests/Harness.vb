@@ -66,6 +66,14 @@ Public MustInherit Class Harness
         Return file
     End Function
 
+    ''' <summary>Opens a new file through File > Recent > r1, as a user reopens one; returns its path.</summary>
+    Protected Function OpenRecent(ByVal name As String, ByVal text As String) As String
+        Dim file As String = NewFile(name, text)
+        Settings.Rec_1 = file
+        Form.r1.PerformClick()
+        Return file
+    End Function
+
     ''' <summary>Calls one of main's own private routines, for steps that sit behind a dialog.</summary>
     Protected Sub CallMain(ByVal name As String, ByVal ParamArray args() As Object)
         GetType(main).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Public).Invoke(Form, args)
@@ -105,6 +113,14 @@ Public MustInherit Class Harness
         Return address
     End Function
     Private server As Process
+
+    ''' <summary>Serves a folder whose version.txt names version; returns its address.</summary>
+    Protected Function ServeVersion(ByVal version As String) As String
+        Dim folder As String = Path.Combine(Root, "server")
+        Directory.CreateDirectory(folder)
+        IO.File.WriteAllText(Path.Combine(folder, "version.txt"), version)
+        Return Serve(folder)
+    End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
         If server IsNot Nothing Then server.Kill()

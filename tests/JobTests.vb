@@ -62,9 +62,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub Job05_ReloadReadsTheFileAgain()
-        Dim file As String = NewFile("a.txt", "first")
-        Settings.Rec_1 = file
-        Form.r1.PerformClick()
+        Dim file As String = OpenRecent("a.txt", "first")
         IO.File.WriteAllText(file, "second")
         Form.Menu_File_Reload.PerformClick()
         Assert.Equal("second", Editor().Text)
@@ -72,9 +70,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub Job06_SaveWritesToTheTabsPath()
-        Dim file As String = NewFile("a.txt", "first")
-        Settings.Rec_1 = file
-        Form.r1.PerformClick()
+        Dim file As String = OpenRecent("a.txt", "first")
         Editor().Text = "changed"
         Assert.Equal("a.txt*", Form.Cpanel.SelectedTab.Text)
         Form.Menu_File_Save.PerformClick()
@@ -264,8 +260,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub Job20_AddToFavouritesAndOpenOne()
-        Settings.Rec_1 = NewFile("fav.txt", "favourite")
-        Form.r1.PerformClick()
+        OpenRecent("fav.txt", "favourite")
         Form.Menu_Favourites_Addtofav.PerformClick()
         Assert.Equal(TabPath(), Settings.Fav_1)
         Assert.True(Form.f1.Available)
@@ -350,10 +345,7 @@ Public Class JobTests
         Assert.Equal("xFavourites", Form.Cpanel.SelectedTab.Text)
         Form.Menu_Favourites_Organize.PerformClick()
         Editor().Text = "changed"
-        Dim server As String = Path.Combine(Root, "server")
-        Directory.CreateDirectory(server)
-        IO.File.WriteAllText(Path.Combine(server, "version.txt"), "0.8.6")
-        Settings.Update_URL = Serve(server)
+        Settings.Update_URL = ServeVersion("0.8.6")
         Using p As New Prompts(DialogResult.Cancel, DialogResult.Yes)
             Form.Menu_Tabs_Close.PerformClick()
             Form.Menu_Help_update.PerformClick()

@@ -197,10 +197,7 @@ Public Class RuleTests
     <Fact>
     Public Sub Update_UpToDateAndServerDown()
         Dim loaded As main = Form
-        Dim folder As String = Path.Combine(Root, "server")
-        Directory.CreateDirectory(folder)
-        IO.File.WriteAllText(Path.Combine(folder, "version.txt"), "0.8.6")
-        Settings.Update_URL = Serve(folder)
+        Settings.Update_URL = ServeVersion("0.8.6")
         Dim update As UpdateV = Notepad_X.My.MyProject.Forms.UpdateV
         Using p As New Prompts()
             update.Check_V()
@@ -234,9 +231,7 @@ Public Class RuleTests
 
     <Fact>
     Public Sub CloseTab_YesSavesToTheTabsPath()
-        Dim file As String = NewFile("a.txt", "old")
-        Settings.Rec_1 = file
-        Form.r1.PerformClick()
+        Dim file As String = OpenRecent("a.txt", "old")
         Editor().Text = "new"
         Using p As New Prompts(DialogResult.Yes)
             Form.contex_close.PerformClick()
