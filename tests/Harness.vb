@@ -130,6 +130,7 @@ Public MustInherit Class Harness
             End Using
             loaded.Dispose()
         End If
+        loaded = Nothing
         Notepad_X.My.MyProject.Forms.Options = Nothing
         Notepad_X.My.MyProject.Forms.About = Nothing
         Notepad_X.My.MyProject.Forms.UpdateV = Nothing
@@ -137,6 +138,12 @@ Public MustInherit Class Harness
             If oldAppData Is Nothing Then key.DeleteValue("AppData", False) Else key.SetValue("AppData", oldAppData)
         End Using
         Settings.Reset()
+        ' Mono frees the fonts and other drawing objects left to the finalizer on its own thread,
+        ' and libgdiplus now and then corrupts its heap when that meets drawing on this one: free
+        ' them here, while this thread waits (the test command's large nursery keeps the collector from
+        ' running them any earlier).
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
         Try
             Directory.Delete(Root, True)
         Catch ex As IOException
