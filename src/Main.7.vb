@@ -195,6 +195,9 @@ Partial Public Class main
         Me.Size = New Point(My.Settings.Size_W, My.Settings.Size_H)
         Me.Location = New Point(My.Settings.Location_X, My.Settings.Location_Y)
         'setting drop
+        Cpanel.AllowDrop = True
+        Me.AllowDrop = True
+        main_toolbox.AllowDrop = True
         AddHandler Cpanel.DragEnter, New DragEventHandler(AddressOf lstTarget_DragEnter)
         AddHandler Cpanel.DragDrop, New DragEventHandler(AddressOf lstTarget_DragDrop)
         AddHandler Me.DragEnter, New DragEventHandler(AddressOf lstTarget_DragEnter)
@@ -214,6 +217,11 @@ Partial Public Class main
 
         If My.Settings.Ruler = True Then
         End If
+        ' Mono sizes a ToolStripTextBox from its text and ignores its Size, so the boxes of the find,
+        ' replace and rename bars keep the designer's width of 100 through their TextBox.
+        For Each box As ToolStripTextBox In {tool_find_text, tool_replace_original, tool_replace_new, tool_rename_name}
+            box.TextBox.MinimumSize = New Size(100, 0)
+        Next
     End Sub
     Private Sub Tool_save_as_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tool_save_as.Click
         save_as()
@@ -311,12 +319,12 @@ Partial Public Class main
         End If
     End Sub
     ''' <summary>
-    ''' Writes the first n items into Fav_1 to Fav_n for n from 1 to 10, and an empty list blanks
-    ''' all ten slots. Slots above n are left as they were, and a list of more than ten items writes
-    ''' no slot at all. For example, with 3 items Fav_4 to Fav_10 keep their earlier values.
+    ''' Blanks all ten slots when the list holds fewer than ten items, then writes the first n items
+    ''' into Fav_1 to Fav_n for n from 1 to 10, so the slots above n end empty. A list of more than
+    ''' ten items writes no slot at all. For example, with 3 items Fav_4 to Fav_10 are blanked.
     ''' </summary>
     Private Sub save_fav()
-        If lb.Items.Count = 0 Then
+        If lb.Items.Count < 10 Then
             My.Settings.Fav_1 = ""
             My.Settings.Fav_2 = ""
             My.Settings.Fav_3 = ""
@@ -327,7 +335,8 @@ Partial Public Class main
             My.Settings.Fav_8 = ""
             My.Settings.Fav_9 = ""
             My.Settings.Fav_10 = ""
-        ElseIf lb.Items.Count = 10 Then
+        End If
+        If lb.Items.Count = 10 Then
             My.Settings.Fav_1 = lb.Items(0)
             My.Settings.Fav_2 = lb.Items(1)
             My.Settings.Fav_3 = lb.Items(2)
@@ -397,6 +406,10 @@ Partial Public Class main
         ' menu shows what was stored.
         My.Settings.Save()
         Do_load_fav()
+        ' Every caller removes the favourites tab next. The focus goes to the tab strip first:
+        ' Mono's TabControl throws when the selected page is removed while a control in it has the
+        ' focus.
+        Cpanel.Focus()
     End Sub
     Private Sub close_all()
         ' The favourites tab is saved and removed first, so that its list is stored and the tab is

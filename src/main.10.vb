@@ -194,8 +194,12 @@ Partial Public Class main
             For Each ctrl In Cpanel.SelectedTab.Controls
                 If TypeOf (ctrl) Is RichTextBoxPrintCtrl Then
                     ' Font objects are immutable, so a new Font is built with the same family and
-                    ' style and only a new size.
-                    ctrl.SelectionFont = New Font(DirectCast(ctrl.SelectionFont.FontFamily, FontFamily), Single.Parse(rtf_size.Text), CType(ctrl.SelectionFont.Style, FontStyle))
+                    ' style and only a new size. Mono's RichTextBox throws here with the caret past
+                    ' the end of a line; the selection then keeps its font.
+                    Try
+                        ctrl.SelectionFont = New Font(DirectCast(ctrl.SelectionFont.FontFamily, FontFamily), Single.Parse(rtf_size.Text), CType(ctrl.SelectionFont.Style, FontStyle))
+                    Catch ex As Exception
+                    End Try
                 End If
             Next
         End If

@@ -285,6 +285,7 @@ Partial Public Class main
         End If
 
 
+        AddHandler txtbox.DragEnter, AddressOf Me.lstTarget_DragEnter
         AddHandler txtbox.DragDrop, AddressOf Me.lstTarget_DragDrop
         AddHandler txtbox.TextChanged, AddressOf RTB_TextChanged
         AddHandler txtbox.SelectionChanged, AddressOf rtb_selchang

@@ -110,8 +110,11 @@ Partial Public Class main
                 ' An empty document is closed without asking. Cancel on the prompt below leaves
                 ' the tab open.
                 If link.Text = "" Then
-                    ' noNEW is set to True before every tab removal in this method.
+                    ' noNEW is set to True before every tab removal in this method, and the focus
+                    ' goes to the tab strip: Mono's TabControl throws when the selected page is
+                    ' removed while a control in it has the focus.
                     noNEW = True
+                    Cpanel.Focus()
                     Cpanel.TabPages.RemoveAt(Cpanel.SelectedIndex)
                 Else
                     Dim Ask_R As String = "Do you want to save ?"
@@ -126,6 +129,7 @@ Partial Public Class main
                     Dim resp As System.Windows.Forms.DialogResult = MsgBox(Ask_R, MsgBoxStyle.YesNoCancel, Cpanel.SelectedTab.Text)
                     If resp = Windows.Forms.DialogResult.No Then
                         noNEW = True
+                        Cpanel.Focus()
                         Cpanel.TabPages.RemoveAt(Cpanel.SelectedIndex)
 
                         ' When only one tab is left, the selection change is skipped.
@@ -146,6 +150,7 @@ Partial Public Class main
                             MsgBox("oups", MsgBoxStyle.Critical)
                         End Try
                         noNEW = True
+                        Cpanel.Focus()
                         Cpanel.TabPages.RemoveAt(Cpanel.SelectedIndex)
 
                     Else : End If

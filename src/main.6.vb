@@ -90,6 +90,9 @@ Partial Public Class main
         noNEW = True
         settings_savethen()
         wXML()
+        ' The icon leaves the notification area with the window; left shown, it keeps the process
+        ' alive.
+        trayIcon.Visible = False
     End Sub
 #End Region
 

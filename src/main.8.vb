@@ -425,6 +425,9 @@ Partial Public Class main
 
     Private Sub PrintToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_File_Print.Click
         PrintDialog1.Document = PrintDocument1
+        ' Mono's print dialog and print preview leave on the document the controller they used,
+        ' so each print and each preview starts again from the standard one.
+        PrintDocument1.PrintController = New StandardPrintController
 
         If PrintDialog1.ShowDialog = DialogResult.OK Then
             PrintDocument1.Print()
@@ -465,6 +468,7 @@ Partial Public Class main
 
     Private Sub PrintPreviewToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_File_Preview.Click
         PrintPreviewDialog1.Document = PrintDocument1
+        PrintDocument1.PrintController = New StandardPrintController
         PrintPreviewDialog1.ShowDialog()
     End Sub
 

@@ -15,15 +15,12 @@ Public Class JobTests
 
     <Fact>
     Public Sub Job02_FileOnTheCommandLineOpensInATab()
-        Dim folder As String = Path.Combine(Root, "my notes")
-        Directory.CreateDirectory(folder)
-        Dim file As String = Path.Combine(folder, "some file.txt")
-        IO.File.WriteAllText(file, "from the command line")
-        Dim exe As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Notepad X.exe")
-        Dim run As Process = Process.Start(New ProcessStartInfo("mono", """" & exe & """ """ & file & """") With {.UseShellExecute = False, .RedirectStandardError = True, .RedirectStandardOutput = True})
+        NewFile("notes.txt", "from the command line")
+        Dim start As String = Path.Combine(Repo, "stubs", "notepadx")
+        Dim run As Process = Process.Start(New ProcessStartInfo("sh", """" & start & """ notes.txt") With {.WorkingDirectory = Root, .UseShellExecute = False, .RedirectStandardError = True, .RedirectStandardOutput = True})
         Try
             Assert.True(WaitFor(Function()
-                                    Dim find As Process = Process.Start(New ProcessStartInfo("xdotool", "search --name ""^some file.txt - Notepad X 0.8.6$""") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                                    Dim find As Process = Process.Start(New ProcessStartInfo("xdotool", "search --name ""^notes.txt - Notepad X 0.8.6$""") With {.UseShellExecute = False, .RedirectStandardOutput = True})
                                     find.WaitForExit()
                                     Return find.ExitCode = 0
                                 End Function, 60))
@@ -104,32 +101,61 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job09_PrintAndPreviewLayOutPages()
-        Editor().Text = String.Join(vbLf, Enumerable.Range(1, 150).Select(Function(i) "line " & i))
+    Public Sub Job09_PrintPrintsEveryLineAndPreviewShowsThePages()
+        Dim lines As String() = Enumerable.Range(1, 150).Select(Function(i) "Line " & i.ToString("000") & " The quick brown fox jumps over the lazy dog.").ToArray()
+        Editor().Text = String.Join(vbLf, lines)
         Dim pages As Integer
         AddHandler Form.PrintDocument1.PrintPage, Sub(s, e) pages += 1
         Dim pdf As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
-        Dim before As Integer = If(Directory.Exists(pdf), Directory.GetFiles(pdf, "*.pdf").Length, 0)
-        Using New Prompts()
-            Form.Menu_File_Print.PerformClick()
-        End Using
-        Assert.True(pages >= 3)
-        Assert.True(WaitFor(Function() Directory.Exists(pdf) AndAlso Directory.GetFiles(pdf, "*.pdf").Length > before, 60))
-        Dim printed As Integer = pages
-        Using New Prompts()
-            Form.Menu_File_Preview.PerformClick()
-        End Using
-        Assert.True(pages >= printed * 2)
+        Dim printed As Integer = 0
+        For Each menu As ToolStripMenuItem In {Form.Menu_File_Print, Form.Menu_File_Preview, Form.Menu_File_Print}
+            Dim before As String() = If(Directory.Exists(pdf), Directory.GetFiles(pdf, "*.pdf"), {})
+            Dim shown As Integer = -1
+            pages = 0
+            Using New Prompts() With {.OnForm = Sub(f)
+                                                    Dim preview As PrintPreviewDialog = TryCast(f, PrintPreviewDialog)
+                                                    If preview Is Nothing Then Return
+                                                    preview.PrintPreviewControl.Refresh()
+                                                    shown = CType(Prompts.Field(preview.PrintPreviewControl, "page_infos"), Array).Length
+                                                End Sub}
+                menu.PerformClick()
+            End Using
+            If menu Is Form.Menu_File_Preview Then
+                Assert.Equal(printed, shown)
+                Assert.Equal(printed, pages)
+                Continue For
+            End If
+            ' CUPS-PDF writes the file a while after the job is sent; it is read once complete.
+            Dim text As String = Nothing
+            Assert.True(WaitFor(Function()
+                                    Dim made As String = Directory.GetFiles(pdf, "*.pdf").Except(before).FirstOrDefault()
+                                    If made Is Nothing Then Return False
+                                    Dim read As Process = Process.Start(New ProcessStartInfo("pdftotext", """" & made & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+                                    text = read.StandardOutput.ReadToEnd()
+                                    read.WaitForExit()
+                                    Return text.Contains(lines.Last())
+                                End Function, 60))
+            Dim at As Integer = 0
+            For Each line As String In lines
+                at = text.IndexOf(line, at)
+                Assert.True(at >= 0, line)
+            Next
+            Assert.True(pages >= 3)
+            printed = pages
+        Next
     End Sub
 
     <Fact>
     Public Sub Job10_ExitClosesTabsAndWritesSettings()
         Editor().Text = "unsaved"
+        Editor().Focus()
+        Assert.True(Form.trayIcon.Visible)
         Using p As New Prompts(DialogResult.No)
             Form.Menu_File_Exit.PerformClick()
             Assert.Equal({"Do you want to save ?"}, p.Seen)
         End Using
         Assert.True(Form.IsDisposed)
+        Assert.False(Form.trayIcon.Visible)
         Dim xml As New Xml.XmlDocument()
         xml.Load(AppData & "Notepad.xml")
         Assert.Equal(CStr(Settings.Size_W), xml.SelectSingleNode("Options/General/Size_W").InnerText)
@@ -163,6 +189,7 @@ Public Class JobTests
         Editor().Text = "abc ABC abc"
         Form.Menu_Edit_Find.PerformClick()
         Assert.True(Form.tool_find.Visible)
+        Assert.Equal(100, Form.tool_find_text.TextBox.Width)
         Form.tool_find_text.Text = "Abc"
         Form.tool_find_find.PerformClick()
         Assert.Equal(0, Editor().SelectionStart)
@@ -177,6 +204,7 @@ Public Class JobTests
     Public Sub Job14_ReplaceEveryOccurrence()
         Editor().Text = "a-b-a"
         Form.Menu_Edit_Replace.PerformClick()
+        Assert.Equal({100, 100}, {Form.tool_replace_original.TextBox.Width, Form.tool_replace_new.TextBox.Width})
         Form.tool_replace_original.Text = "a"
         Form.tool_replace_new.Text = "xy"
         Form.tool_replace_replace.PerformClick()
@@ -187,6 +215,7 @@ Public Class JobTests
     Public Sub Job15_RenameTab()
         Form.Menu_Tabs_Rename.PerformClick()
         Assert.Equal("Document 1", Form.tool_rename_name.Text)
+        Assert.Equal(100, Form.tool_rename_name.TextBox.Width)
         Form.tool_rename_name.Text = "notes"
         Form.tool_rename_rename.PerformClick()
         Assert.Equal("notes", Form.Cpanel.SelectedTab.Text)
@@ -196,6 +225,7 @@ Public Class JobTests
     <Fact>
     Public Sub Job16_CloseTabAsksOnlyWhenChanged()
         Form.Menu_File_New.PerformClick()
+        Editor().Focus()
         Form.Menu_Tabs_Close.PerformClick()
         Assert.Equal(1, Form.Cpanel.TabCount)
         Form.Menu_File_New.PerformClick()
@@ -203,6 +233,7 @@ Public Class JobTests
         Using p As New Prompts(DialogResult.Cancel, DialogResult.No)
             Form.Menu_Tabs_Close.PerformClick()
             Assert.Equal(2, Form.Cpanel.TabCount)
+            Editor().Focus()
             Form.Menu_Tabs_Close.PerformClick()
             Assert.Equal(2, p.Seen.Count)
         End Using
@@ -278,10 +309,12 @@ Public Class JobTests
         Assert.Equal("Favourites", tab.Text)
         Dim list As ListBox = tab.Controls.OfType(Of ListBox)().Single()
         Assert.Equal({Settings.Fav_1, Settings.Fav_2}, list.Items.Cast(Of String)().ToArray())
+        list.Focus()
         list.SelectedIndex = 0
         tab.Controls.OfType(Of Button)().Single(Function(b) b.Text = "Remove").PerformClick()
         tab.Controls.OfType(Of Button)().Single(Function(b) b.Text = "Save").PerformClick()
-        Assert.Equal(Path.Combine(Root, "two.txt"), Settings.Fav_1)
+        Assert.Equal({Path.Combine(Root, "two.txt"), ""}, {Settings.Fav_1, Settings.Fav_2})
+        Assert.False(Form.f2.Available)
         Assert.False(Form.Cpanel.TabPages.Contains(tab))
     End Sub
 
@@ -371,6 +404,16 @@ Public Class JobTests
         Assert.Equal(HorizontalAlignment.Center, Editor().SelectionAlignment)
         Assert.True(Form.rtf_bold.Checked)
         Assert.True(Form.rtf_center.Checked)
+        ' In a loaded .rtf, clicks below the text and past the end of its 12 pt first line, twice.
+        OpenRecent("twelve.rtf", "{\rtf1\ansi\fs24 first line\par second\par}")
+        For Each y As Integer In {60, 3, 60, 3}
+            Dim click As New MouseEventArgs(MouseButtons.Left, 1, Editor().Width - 40, y, 0)
+            For Each raise As String In {"OnMouseDown", "OnMouseUp"}
+                GetType(Control).GetMethod(raise, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Editor(), {click})
+            Next
+        Next
+        Assert.Equal("first line".Length, Editor().SelectionStart)
+        Assert.Equal("12", Form.rtf_size.Text)
     End Sub
 
     <Fact>
@@ -474,11 +517,19 @@ Public Class JobTests
     <Fact>
     Public Sub Job34_DroppedFilesOpen()
         Dim file As String = NewFile("dropped.txt", "dropped text")
-        Dim drop As New DragEventArgs(New DataObject(DataFormats.FileDrop, {file}), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)
-        GetType(Control).GetMethod("OnDragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Form.Cpanel, {drop})
-        Assert.Equal(2, Form.Cpanel.TabCount)
-        Assert.Equal("dropped.txt", Form.Cpanel.SelectedTab.Text)
-        Assert.Equal("dropped text", Editor().Text)
+        For Each target As Control In {Form, Form.Cpanel, Form.main_toolbox, Editor()}
+            ' What a drop does: only a control that allows drops is offered it, its DragEnter picks
+            ' the effect, and DragDrop follows only when that effect is not None.
+            Assert.True(target.AllowDrop, target.Name)
+            Dim drop As New DragEventArgs(New DataObject(DataFormats.FileDrop, {file}), 0, 0, 0, DragDropEffects.Copy Or DragDropEffects.Move, DragDropEffects.None)
+            For Each raise As String In {"OnDragEnter", "OnDragDrop"}
+                GetType(Control).GetMethod(raise, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {drop})
+                Assert.Equal(DragDropEffects.Copy, drop.Effect)
+            Next
+            Assert.Equal("dropped.txt", Form.Cpanel.SelectedTab.Text)
+            Assert.Equal("dropped text", Editor().Text)
+        Next
+        Assert.Equal(5, Form.Cpanel.TabCount)
     End Sub
 
     <Fact>

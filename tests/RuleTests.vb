@@ -85,7 +85,7 @@ Public Class RuleTests
     End Sub
 
     <Fact>
-    Public Sub SaveFav_EmptyBlanksAllSomeLeavesTheRestTenFillsAll()
+    Public Sub SaveFav_EmptyBlanksAllSomeBlanksTheRestTenFillsAll()
         Dim f As String() = Enumerable.Range(1, 10).Select(Function(i) NewFile(i & ".txt", "")).ToArray()
         Settings.Fav_1 = f(0)
         Settings.Fav_5 = f(4)
@@ -94,7 +94,7 @@ Public Class RuleTests
         Assert.Equal("", Settings.Fav_5)
         Settings.Fav_5 = f(4)
         SaveFavourites(f(7), f(8), f(9))
-        Assert.Equal({f(7), f(8), f(9), "", f(4)}, {Settings.Fav_1, Settings.Fav_2, Settings.Fav_3, Settings.Fav_4, Settings.Fav_5})
+        Assert.Equal({f(7), f(8), f(9), "", ""}, {Settings.Fav_1, Settings.Fav_2, Settings.Fav_3, Settings.Fav_4, Settings.Fav_5})
         SaveFavourites(f)
         Assert.Equal(f(4), Settings.Fav_5)
         Assert.Equal(f(9), Settings.Fav_10)
