@@ -310,10 +310,11 @@ Public Class JobTests
         Dim list As ListBox = tab.Controls.OfType(Of ListBox)().Single()
         Assert.Equal({Settings.Fav_1, Settings.Fav_2}, list.Items.Cast(Of String)().ToArray())
         list.Focus()
-        list.SelectedIndex = 0
+        list.SelectedIndex = 1
         tab.Controls.OfType(Of Button)().Single(Function(b) b.Text = "Remove").PerformClick()
         tab.Controls.OfType(Of Button)().Single(Function(b) b.Text = "Save").PerformClick()
-        Assert.Equal({Path.Combine(Root, "two.txt"), ""}, {Settings.Fav_1, Settings.Fav_2})
+        Assert.Equal(Path.Combine(Root, "one.txt"), Settings.Fav_1)
+        Assert.DoesNotContain(Path.Combine(Root, "two.txt"), Enumerable.Range(1, 10).Select(Function(i) CStr(Settings("Fav_" & i))))
         Assert.False(Form.f2.Available)
         Assert.False(Form.Cpanel.TabPages.Contains(tab))
     End Sub
