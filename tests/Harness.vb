@@ -79,6 +79,11 @@ Public MustInherit Class Harness
         GetType(main).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Public).Invoke(Form, args)
     End Sub
 
+    ''' <summary>Raises one of a control's events through its protected On... method, as Mono's event loop does.</summary>
+    Protected Shared Sub Raise(ByVal target As Control, ByVal name As String, ByVal e As EventArgs)
+        GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {e})
+    End Sub
+
     Protected Sub SetField(ByVal name As String, ByVal value As Object)
         GetType(main).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(Form, value)
     End Sub

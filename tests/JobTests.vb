@@ -409,8 +409,8 @@ Public Class JobTests
         OpenRecent("twelve.rtf", "{\rtf1\ansi\fs24 first line\par second\par}")
         For Each y As Integer In {60, 3, 60, 3}
             Dim click As New MouseEventArgs(MouseButtons.Left, 1, Editor().Width - 40, y, 0)
-            For Each raise As String In {"OnMouseDown", "OnMouseUp"}
-                GetType(Control).GetMethod(raise, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Editor(), {click})
+            For Each method As String In {"OnMouseDown", "OnMouseUp"}
+                Raise(Editor(), method, click)
             Next
         Next
         Assert.Equal("first line".Length, Editor().SelectionStart)
@@ -523,8 +523,8 @@ Public Class JobTests
             ' the effect, and DragDrop follows only when that effect is not None.
             Assert.True(target.AllowDrop, target.Name)
             Dim drop As New DragEventArgs(New DataObject(DataFormats.FileDrop, {file}), 0, 0, 0, DragDropEffects.Copy Or DragDropEffects.Move, DragDropEffects.None)
-            For Each raise As String In {"OnDragEnter", "OnDragDrop"}
-                GetType(Control).GetMethod(raise, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {drop})
+            For Each method As String In {"OnDragEnter", "OnDragDrop"}
+                Raise(target, method, drop)
                 Assert.Equal(DragDropEffects.Copy, drop.Effect)
             Next
             Assert.Equal("dropped.txt", Form.Cpanel.SelectedTab.Text)
