@@ -173,10 +173,12 @@ Partial Public Class main
                     rtf_bullets.Checked = False
                 End If
 
-                ' SizeInPoints keeps the box in points whatever unit the font uses. This
-                ' assignment raises TextChanged on rtf_size, which applies the same size to the
-                ' selection again.
+                ' SizeInPoints keeps the box in points whatever unit the font uses. The box only
+                ' shows the size here: setting a font at a bare caret past a line end breaks Mono's
+                ' caret, and the next key then ends the program.
+                RemoveHandler rtf_size.TextChanged, AddressOf rtf_size_Click
                 rtf_size.Text = ctrl.SelectionFont.SizeInPoints
+                AddHandler rtf_size.TextChanged, AddressOf rtf_size_Click
 
             End If
         Next
@@ -185,8 +187,8 @@ Partial Public Class main
 
 
     ''' <summary>
-    ''' Runs on every change to the box text, not on click. That includes each typed keystroke and
-    ''' the assignment in RefreshBB, so typing "14" applies size 1 first and then 14.
+    ''' Runs on every change to the box text, not on click, but for the assignment in RefreshBB.
+    ''' That includes each typed keystroke, so typing "14" applies size 1 first and then 14.
     ''' </summary>
     Private Sub rtf_size_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rtf_size.TextChanged
         ' IsNumeric guards Single.Parse, so text such as "" or "abc" leaves the font unchanged.
@@ -194,12 +196,8 @@ Partial Public Class main
             For Each ctrl In Cpanel.SelectedTab.Controls
                 If TypeOf (ctrl) Is RichTextBoxPrintCtrl Then
                     ' Font objects are immutable, so a new Font is built with the same family and
-                    ' style and only a new size. Mono's RichTextBox throws here with the caret past
-                    ' the end of a line; the selection then keeps its font.
-                    Try
-                        ctrl.SelectionFont = New Font(DirectCast(ctrl.SelectionFont.FontFamily, FontFamily), Single.Parse(rtf_size.Text), CType(ctrl.SelectionFont.Style, FontStyle))
-                    Catch ex As Exception
-                    End Try
+                    ' style and only a new size.
+                    ctrl.SelectionFont = New Font(DirectCast(ctrl.SelectionFont.FontFamily, FontFamily), Single.Parse(rtf_size.Text), CType(ctrl.SelectionFont.Style, FontStyle))
                 End If
             Next
         End If

@@ -79,8 +79,8 @@ Public MustInherit Class Harness
         GetType(main).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Public).Invoke(Form, args)
     End Sub
 
-    ''' <summary>Raises one of a control's events through its protected On... method, as Mono's event loop does.</summary>
-    Protected Shared Sub Raise(ByVal target As Control, ByVal name As String, ByVal e As EventArgs)
+    ''' <summary>Hands a control an event (to its protected On... method) or a message (to WndProc), as Mono's event loop does.</summary>
+    Protected Shared Sub Raise(ByVal target As Control, ByVal name As String, ByVal e As Object)
         GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {e})
     End Sub
 

@@ -415,6 +415,11 @@ Public Class JobTests
         Next
         Assert.Equal("first line".Length, Editor().SelectionStart)
         Assert.Equal("12", Form.rtf_size.Text)
+        ' Then End and a letter through the editor's own key handling.
+        For Each key As Message In {Message.Create(Editor().Handle, &H100, New IntPtr(Keys.End), IntPtr.Zero), Message.Create(Editor().Handle, &H102, New IntPtr(AscW("s"c)), IntPtr.Zero)}
+            Raise(Editor(), "WndProc", key)
+        Next
+        Assert.StartsWith("first lines", Editor().Text)
     End Sub
 
     <Fact>
