@@ -406,10 +406,8 @@ Partial Public Class main
         ' menu shows what was stored.
         My.Settings.Save()
         Do_load_fav()
-        ' Every caller removes the favourites tab next. The focus goes to the tab strip first:
-        ' Mono's TabControl throws when the selected page is removed while a control in it has the
-        ' focus.
-        Cpanel.Focus()
+        ' Every caller removes the favourites tab next.
+        If Cpanel.SelectedTab Is fav_tab Then tableave()
     End Sub
     Private Sub close_all()
         ' The favourites tab is saved and removed first, so that its list is stored and the tab is

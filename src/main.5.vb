@@ -110,12 +110,11 @@ Partial Public Class main
                 ' An empty document is closed without asking. Cancel on the prompt below leaves
                 ' the tab open.
                 If link.Text = "" Then
-                    ' noNEW is set to True before every tab removal in this method, and the focus
-                    ' goes to the tab strip: Mono's TabControl throws when the selected page is
-                    ' removed while a control in it has the focus.
+                    ' noNEW is set to True before every tab removal in this method, and tableave
+                    ' first moves the selection off the tab.
                     noNEW = True
-                    Cpanel.Focus()
-                    Cpanel.TabPages.RemoveAt(Cpanel.SelectedIndex)
+                    tableave()
+                    Cpanel.TabPages.RemoveAt(x)
                 Else
                     Dim Ask_R As String = "Do you want to save ?"
 
@@ -129,8 +128,8 @@ Partial Public Class main
                     Dim resp As System.Windows.Forms.DialogResult = MsgBox(Ask_R, MsgBoxStyle.YesNoCancel, Cpanel.SelectedTab.Text)
                     If resp = Windows.Forms.DialogResult.No Then
                         noNEW = True
-                        Cpanel.Focus()
-                        Cpanel.TabPages.RemoveAt(Cpanel.SelectedIndex)
+                        tableave()
+                        Cpanel.TabPages.RemoveAt(x)
 
                         ' When only one tab is left, the selection change is skipped.
                         If Cpanel.TabCount <> 1 Then
@@ -150,13 +149,28 @@ Partial Public Class main
                             MsgBox("oups", MsgBoxStyle.Critical)
                         End Try
                         noNEW = True
-                        Cpanel.Focus()
-                        Cpanel.TabPages.RemoveAt(Cpanel.SelectedIndex)
+                        tableave()
+                        Cpanel.TabPages.RemoveAt(x)
 
                     Else : End If
                 End If
             End If
         Next
+    End Sub
+    ''' <summary>
+    ''' Runs before the selected tab is removed: the tab after it (before it, for the last one) is
+    ''' selected, and with no other tab the focus goes to the tab strip. Mono's TabControl leaves
+    ''' the page that takes a removed selected page's place hidden, and throws when the selected
+    ''' page is removed while a control in it has the focus.
+    ''' </summary>
+    Private Sub tableave()
+        If Cpanel.TabCount = 1 Then
+            Cpanel.Focus()
+        ElseIf Cpanel.SelectedIndex = Cpanel.TabCount - 1 Then
+            Cpanel.SelectTab(Cpanel.SelectedIndex - 1)
+        Else
+            Cpanel.SelectTab(Cpanel.SelectedIndex + 1)
+        End If
     End Sub
 
     'tools

@@ -56,6 +56,13 @@ Public MustInherit Class Harness
         Return Form.Cpanel.SelectedTab.Controls.OfType(Of RichTextBoxPrintCtrl)().First()
     End Function
 
+    ''' <summary>Checks that the selected tab is name and is shown: its editor visible, the title naming it.</summary>
+    Protected Sub AssertShown(ByVal name As String)
+        Assert.Equal(name, Form.Cpanel.SelectedTab.Text)
+        Assert.True(Editor().Visible)
+        Assert.Equal(name & " - Notepad X 0.8.6", Form.Text)
+    End Sub
+
     Protected Function TabPath() As String
         Return Form.Cpanel.SelectedTab.Controls.OfType(Of LinkLabel)().First().Text
     End Function

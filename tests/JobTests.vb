@@ -225,9 +225,11 @@ Public Class JobTests
     <Fact>
     Public Sub Job16_CloseTabAsksOnlyWhenChanged()
         Form.Menu_File_New.PerformClick()
+        Form.s_1.PerformClick()
         Editor().Focus()
         Form.Menu_Tabs_Close.PerformClick()
         Assert.Equal(1, Form.Cpanel.TabCount)
+        AssertShown("Document 2")
         Form.Menu_File_New.PerformClick()
         Editor().Text = "keep"
         Using p As New Prompts(DialogResult.Cancel, DialogResult.No)
@@ -238,6 +240,7 @@ Public Class JobTests
             Assert.Equal(2, p.Seen.Count)
         End Using
         Assert.Equal(1, Form.Cpanel.TabCount)
+        AssertShown("Document 2")
     End Sub
 
     <Fact>
@@ -307,6 +310,8 @@ Public Class JobTests
         Form.Menu_Favourites_Organize.PerformClick()
         Dim tab As TabPage = Form.Cpanel.SelectedTab
         Assert.Equal("Favourites", tab.Text)
+        Form.Menu_File_New.PerformClick()
+        Form.Cpanel.SelectedTab = tab
         Dim list As ListBox = tab.Controls.OfType(Of ListBox)().Single()
         Assert.Equal({Settings.Fav_1, Settings.Fav_2}, list.Items.Cast(Of String)().ToArray())
         list.Focus()
@@ -317,6 +322,7 @@ Public Class JobTests
         Assert.DoesNotContain(Path.Combine(Root, "two.txt"), Enumerable.Range(1, 10).Select(Function(i) CStr(Settings("Fav_" & i))))
         Assert.False(Form.f2.Available)
         Assert.False(Form.Cpanel.TabPages.Contains(tab))
+        AssertShown("Document 2")
     End Sub
 
     <Fact>
