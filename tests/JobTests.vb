@@ -104,30 +104,43 @@ Public Class JobTests
     Public Sub Job09_PrintPrintsEveryLineAndPreviewShowsThePages()
         Dim lines As String() = Enumerable.Range(1, 150).Select(Function(i) "Line " & i.ToString("000") & " The quick brown fox jumps over the lazy dog.").ToArray()
         Editor().Text = String.Join(vbLf, lines)
-        Dim pages As Integer
-        AddHandler Form.PrintDocument1.PrintPage, Sub(s, e) pages += 1
+        Dim pages, firstPage As Integer
+        ' After the first page, main's checkPrint tells how many lines that page laid out.
+        AddHandler Form.PrintDocument1.PrintPage, Sub(s, e)
+                                                      pages += 1
+                                                      If pages = 1 Then firstPage = Editor().Text.Substring(0, CInt(Prompts.Field(Form, "checkPrint"))).TrimEnd(CChar(vbLf)).Split(CChar(vbLf)).Length
+                                                  End Sub
         Dim pdf As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
-        Dim printed As Integer = 0
         For Each menu As ToolStripMenuItem In {Form.Menu_File_Print, Form.Menu_File_Preview, Form.Menu_File_Print}
             Dim before As String() = If(Directory.Exists(pdf), Directory.GetFiles(pdf, "*.pdf"), {})
-            Dim shown As Integer = -1
+            Dim shown As Printing.PreviewPageInfo() = Nothing
+            Dim image As Bitmap = Nothing
             pages = 0
             Using New Prompts() With {.OnForm = Sub(f)
                                                     Dim preview As PrintPreviewDialog = TryCast(f, PrintPreviewDialog)
                                                     If preview Is Nothing Then Return
                                                     preview.PrintPreviewControl.Refresh()
-                                                    shown = CType(Prompts.Field(preview.PrintPreviewControl, "page_infos"), Array).Length
+                                                    shown = CType(Prompts.Field(preview.PrintPreviewControl, "page_infos"), Printing.PreviewPageInfo())
+                                                    image = New Bitmap(shown(0).Image)
                                                 End Sub}
                 menu.PerformClick()
             End Using
             If menu Is Form.Menu_File_Preview Then
-                Assert.Equal(printed, shown)
-                Assert.Equal(printed, pages)
+                Assert.Equal(pages, shown.Length)
+                ' The first page's image (a pixel to a hundredth of an inch) holds a row of text for
+                ' each line laid out on it, from the top left corner of the margins at (100, 100).
+                Dim inked As Func(Of Integer, Integer, Boolean) = Function(x, y) image.GetPixel(x, y).GetBrightness() < 0.5
+                Dim rows As Integer() = Enumerable.Range(0, image.Height).Where(Function(y) Enumerable.Range(0, image.Width).Any(Function(x) inked(x, y))).ToArray()
+                Assert.Equal(firstPage, rows.Where(Function(y, i) i = 0 OrElse rows(i - 1) <> y - 1).Count())
+                Assert.InRange(rows.First(), 100, 110)
+                Assert.InRange(Enumerable.Range(0, image.Width).First(Function(x) rows.Any(Function(y) inked(x, y))), 100, 110)
                 Continue For
             End If
-            ' CUPS-PDF writes the file a while after the job is sent; it is read once complete.
+            ' CUPS-PDF makes its folder with its first file, and writes the file a while after the
+            ' job is sent; it is read once complete.
             Dim text As String = Nothing
             Assert.True(WaitFor(Function()
+                                    If Not Directory.Exists(pdf) Then Return False
                                     Dim made As String = Directory.GetFiles(pdf, "*.pdf").Except(before).FirstOrDefault()
                                     If made Is Nothing Then Return False
                                     Dim read As Process = Process.Start(New ProcessStartInfo("pdftotext", """" & made & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
@@ -141,7 +154,6 @@ Public Class JobTests
                 Assert.True(at >= 0, line)
             Next
             Assert.True(pages >= 3)
-            printed = pages
         Next
     End Sub
 
