@@ -17,7 +17,8 @@ Public Class JobTests
     Public Sub Job02_FileOnTheCommandLineOpensInATab()
         NewFile("notes.txt", "from the command line")
         Dim start As String = Path.Combine(Repo, "stubs", "notepadx")
-        Dim run As Process = Process.Start(New ProcessStartInfo("sh", """" & start & """ notes.txt") With {.WorkingDirectory = Root, .UseShellExecute = False, .RedirectStandardError = True, .RedirectStandardOutput = True})
+        ' With settings of its own: a user.config that Mono wrote at an earlier exit holds empty values.
+        Dim run As Process = Process.Start(New ProcessStartInfo("env", "XDG_DATA_HOME=""" & Root & """ sh """ & start & """ notes.txt") With {.WorkingDirectory = Root, .UseShellExecute = False, .RedirectStandardError = True, .RedirectStandardOutput = True})
         Try
             Assert.True(WaitFor(Function()
                                     Dim find As Process = Process.Start(New ProcessStartInfo("xdotool", "search --name ""^notes.txt - Notepad X 0.8.6$""") With {.UseShellExecute = False, .RedirectStandardOutput = True})
