@@ -17,7 +17,7 @@ Public Class JobTests
     Public Sub Job02_FileOnTheCommandLineOpensInATab()
         NewFile("notes.txt", "from the command line")
         Dim start As String = Path.Combine(Repo, "stubs", "notepadx")
-        ' With settings of its own: a user.config that Mono wrote at an earlier exit holds empty values.
+        ' With settings of its own: it neither reads nor changes the user.config of the user's own runs.
         Dim run As Process = Process.Start(New ProcessStartInfo("env", "XDG_DATA_HOME=""" & Root & """ sh """ & start & """ notes.txt") With {.WorkingDirectory = Root, .UseShellExecute = False, .RedirectStandardError = True, .RedirectStandardOutput = True})
         Try
             Assert.True(WaitFor(Function()

@@ -149,6 +149,22 @@ Public Class RuleTests
     End Sub
 
     <Fact>
+    Public Sub Settings_SavedDefaultsComeBackAfterAReload()
+        ' Settings as a new user's start reads them: no user.config (Mono's is in a folder named after
+        ' the app domain), the defaults not yet set.
+        For Each config As String In Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "user.config", SearchOption.AllDirectories)
+            If config.Contains(AppDomain.CurrentDomain.FriendlyName & "_") Then File.Delete(config)
+        Next
+        Dim started As New Notepad_X.My.MySettings()
+        Assert.Equal("en", started.Language)
+        started.Save()
+        started.Reload()
+        Assert.Equal("en", started.Language)
+        Assert.Equal("0", started.Color_Font)
+        Assert.Equal("http://project-site.example/update/", started.Update_URL)
+    End Sub
+
+    <Fact>
     Public Sub LanguageFile_FillsTheReadPositionsAndABrokenFileFallsBackToEnglish()
         Form.Read_Language_XML(Language.Write(Path.Combine(Root, "test.nxt")))
         Assert.Equal("xFile", Form.Menu_File.Text)
