@@ -40,6 +40,9 @@ Public Class About
         Dim b1 As System.Drawing.Drawing2D.LinearGradientBrush
         b1 = New System.Drawing.Drawing2D.LinearGradientBrush(p1, p2, c1, System.Drawing.Color.WhiteSmoke)
         g.DrawString(s, fnt, b1, stringLocation)
+        b1.Dispose()
+        fnt.Dispose()
+        g.Dispose()
         currentGradientShift += gradiantStep
         ' Steps of 5 from 10 land exactly on 200 and -50, so the end x sweeps 10 to 200, back to
         ' -50, and up again. A start or step that misses these values would never reverse.

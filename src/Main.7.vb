@@ -116,9 +116,10 @@ Partial Public Class main
     ''' "en" silently, and any other value shows the error but keeps the chosen language.
     ''' </summary>
     Private Sub hash(ByVal file, ByVal soft)
+        Dim sr As System.IO.StreamReader = Nothing
         Try
             If My.Computer.FileSystem.FileExists(file.ToString) Then
-                Dim sr As System.IO.StreamReader = New IO.StreamReader(file.ToString, System.Text.UTF8Encoding.UTF8)
+                sr = New IO.StreamReader(file.ToString, System.Text.UTF8Encoding.UTF8)
                 Dim language As Xml.XmlTextReader = New System.Xml.XmlTextReader(sr)
                 ' With no resolver, external entities and DTDs named in the language file are not
                 ' fetched while it is parsed.
@@ -142,6 +143,8 @@ Partial Public Class main
             Else
                 MsgBox("Wrong language file! " + ex.ToString, MsgBoxStyle.Critical, "Error")
             End If
+        Finally
+            If sr IsNot Nothing Then sr.Close()
         End Try
     End Sub
     Private Sub main_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -178,7 +181,7 @@ Partial Public Class main
                         tmp = file
                         open_direct()
                     ElseIf My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath & "\" & file) = True Then
-                        tmp = file
+                        tmp = My.Application.Info.DirectoryPath & "\" & file
                         open_direct()
                     Else
                         newtab()

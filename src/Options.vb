@@ -199,6 +199,7 @@ Public Class Options
     ''' </summary>
     Private Sub hash(ByVal file, ByVal soft)
         Dim err As Boolean
+        Dim streadr As System.IO.StreamReader = Nothing
         Try
 
             If My.Computer.FileSystem.FileExists(file.ToString) Then
@@ -206,7 +207,7 @@ Public Class Options
                 Exit Sub
             End If
 
-            Dim streadr As New System.IO.StreamReader(file.ToString, System.Text.Encoding.UTF8)
+            streadr = New System.IO.StreamReader(file.ToString, System.Text.Encoding.UTF8)
             Dim xmltextr As New Xml.XmlTextReader(streadr)
             xmltextr.XmlResolver = Nothing
 
@@ -238,6 +239,8 @@ Public Class Options
             Else
                 lang_combo.SelectedIndex = 0
             End If
+        Finally
+            If streadr IsNot Nothing Then streadr.Close()
         End Try
     End Sub
 
@@ -259,11 +262,11 @@ Public Class Options
     End Sub
     Sub make_reg()
         ' The command is the executable path and %1, each wrapped in main.ii.Text. It uses the
-        ' working directory at the time Save is clicked.
-        Dim s As String = main.ii.Text & Environment.CurrentDirectory & "\Notepad X.exe" & main.ii.Text & main.ii.Text & "%1" & main.ii.Text
+        ' folder that holds the program, whatever the working directory is.
+        Dim s As String = main.ii.Text & My.Application.Info.DirectoryPath & "\Notepad X.exe" & main.ii.Text & main.ii.Text & "%1" & main.ii.Text
         My.Computer.Registry.ClassesRoot.CreateSubKey("NotepadX.exe").CreateSubKey("shell").CreateSubKey("open").CreateSubKey("command").SetValue("", s)
-        s = Environment.CurrentDirectory & "\NotepadX.exe"
-        My.Computer.Registry.ClassesRoot.CreateSubKey("NotepadX.exe").CreateSubKey("DefaultIcon").SetValue("", Environment.CurrentDirectory & "\Notepad X.exe")
+        s = My.Application.Info.DirectoryPath & "\NotepadX.exe"
+        My.Computer.Registry.ClassesRoot.CreateSubKey("NotepadX.exe").CreateSubKey("DefaultIcon").SetValue("", My.Application.Info.DirectoryPath & "\Notepad X.exe")
     End Sub
     Sub reg_write(ByVal ext)
         ' The default value points the extension at the key made in make_reg, so make_reg must run

@@ -124,11 +124,12 @@ Partial Public Class main
     End Sub
     ''' <summary>
     ''' Copies the formatting of the selection in the current tab's editor onto the toolbar buttons
-    ''' and the size box.
+    ''' and the size box. A selection over more than one font has no SelectionFont, and leaves
+    ''' them as they are.
     ''' </summary>
     Private Sub RefreshBB()
         For Each ctrl In Cpanel.SelectedTab.Controls
-            If TypeOf (ctrl) Is RichTextBoxPrintCtrl Then
+            If TypeOf (ctrl) Is RichTextBoxPrintCtrl AndAlso ctrl.SelectionFont IsNot Nothing Then
                 If ctrl.SelectionFont.Bold = True Then
                     rtf_bold.Checked = True
                 Else

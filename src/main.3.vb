@@ -25,9 +25,8 @@ Partial Public Class main
                     ' after the file.
                     Cpanel.SelectedTab.Text = My.Computer.FileSystem.GetFileInfo(tmp).Name
 
-                    Dim check As String = Path.GetExtension(tmp)
-                    ' The comparison is case-sensitive: a file ending in ".RTF" goes to the
-                    ' plain-text branch.
+                    Dim check As String = Path.GetExtension(tmp).ToLower
+                    ' The extension is compared in lower case, so ".RTF" is read as rich text too.
                     If check = ".rtf" Then
                         ctrl.LoadFile(tmp, RichTextBoxStreamType.RichText)
 

@@ -19,7 +19,7 @@ Partial Public Class main
                         Try
                             Cpanel.SelectedTab.Text = My.Computer.FileSystem.GetFileInfo(OpenFile.FileName).Name
 
-                            Dim file_ext As String = System.IO.Path.GetExtension(OpenFile.FileName)
+                            Dim file_ext As String = System.IO.Path.GetExtension(OpenFile.FileName).ToLower
 
                             If file_ext = ".rtf" Then
                                 c.LoadFile(OpenFile.FileName, RichTextBoxStreamType.RichText)
@@ -331,13 +331,13 @@ Partial Public Class main
 
     End Sub
     Private Sub lstTarget_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
-        ' One tab serves the whole drop. Each text or rtf file reloads that same tab, so the last
-        ' one loaded wins, and images are pasted into it in turn.
-        newtab()
+        ' Each dropped file gets a tab of its own: a text or rtf file is loaded into it, and an
+        ' image is pasted into it.
         For Each DragFileName As String In e.Data.GetData(DataFormats.FileDrop)
-            Dim file_ext As String = System.IO.Path.GetExtension(DragFileName)
-            ' Extension checks are case-sensitive. ".RTF", and image extensions not listed here
-            ' such as ".PNG", fall through to the plain-text branch.
+            newtab()
+            Dim file_ext As String = System.IO.Path.GetExtension(DragFileName).ToLower
+            ' Extension checks ignore case: ".RTF" is read as rich text and ".PNG" as an image.
+            ' Extensions not listed here fall through to the plain-text branch.
             If file_ext = ".rtf" Then
                 Cpanel.SelectedTab.Text = System.IO.Path.GetFileName(DragFileName)
                 For Each c In Cpanel.SelectedTab.Controls
@@ -379,11 +379,14 @@ Partial Public Class main
                 Next
 
             End If
-
-
+            ' As in open, the tab is left unmarked after the load, so the next edit adds "*".
+            For Each t In Cpanel.SelectedTab.Controls
+                If TypeOf t Is TextBox Then
+                    t.text = 0
+                End If
+            Next
+            tabnameclear()
         Next
-
-        tabnameclear()
     End Sub
 #End Region
 End Class

@@ -11,15 +11,13 @@ Partial Public Class main
                     save_as()
                 Else
                     If link.Text.Length > 3 Then
-                        ' When the stored path no longer exists, nothing is written here, but
-                        ' tabnameclear and tabrefresh still run.
+                        ' When the stored path no longer exists, save_as asks for a new one.
                         If My.Computer.FileSystem.FileExists(link.text) Then
                             For Each textb As Object In Cpanel.SelectedTab.Controls
                                 If TypeOf textb Is RichTextBoxPrintCtrl = True Then
-                                    Dim extension As String = Path.GetExtension(link.text)
-                                    ' The match is exact and case-sensitive: only ".rtf" is
-                                    ' written as rich text. ".RTF" and every other extension are
-                                    ' written as plain text.
+                                    Dim extension As String = Path.GetExtension(link.text).ToLower
+                                    ' Only ".rtf", in any case, is written as rich text. Every
+                                    ' other extension is written as plain text.
                                     If extension = ".rtf" Then
                                         textb.SaveFile(link.text, RichTextBoxStreamType.RichText)
                                     Else
@@ -37,6 +35,9 @@ Partial Public Class main
                                     text.text = "0"
                                 End If
                             Next
+                            tabnameclear()
+                        Else
+                            save_as()
                         End If
                     Else
                         save_as()
@@ -45,7 +46,6 @@ Partial Public Class main
             End If
             End If
         Next
-        tabnameclear()
         tabrefresh()
     End Sub
 
@@ -68,7 +68,7 @@ Partial Public Class main
                         ' The tab shows only the file name, while the LinkLabel below keeps the
                         ' full path. For example, "docs\a.rtf" shows as "a.rtf".
                         Cpanel.SelectedTab.Text = My.Computer.FileSystem.GetFileInfo(SaveFile.FileName).Name
-                        Dim extension As String = Path.GetExtension(SaveFile.FileName)
+                        Dim extension As String = Path.GetExtension(SaveFile.FileName).ToLower
                         ' The HTML choice is written as plain text, because only ".rtf" selects
                         ' RichText.
                         If extension = ".rtf" Then
@@ -148,6 +148,11 @@ Partial Public Class main
                         Catch ex As Exception
                             MsgBox("oups", MsgBoxStyle.Critical)
                         End Try
+                        ' A save that was cancelled or failed leaves the flag at "1", and the tab
+                        ' stays open.
+                        For Each flag As Object In Cpanel.SelectedTab.Controls
+                            If TypeOf flag Is TextBox AndAlso flag.text <> "0" Then Exit Sub
+                        Next
                         noNEW = True
                         tableave()
                         Cpanel.TabPages.RemoveAt(x)
@@ -208,13 +213,13 @@ Partial Public Class main
                     Dim currentFont As System.Drawing.Font = textb.SelectionFont
                     Dim newFontStyle As System.Drawing.FontStyle
                     If textb.SelectionFont.Bold = True Then
-                        newFontStyle = FontStyle.Regular
+                        newFontStyle = currentFont.Style And Not FontStyle.Bold
                     Else
-                        newFontStyle = FontStyle.Bold
+                        newFontStyle = currentFont.Style Or FontStyle.Bold
                     End If
-                    ' The new font carries only the one style, so any other style already on the
-                    ' selection is dropped. Bold on italic text, for example, gives bold only. The
-                    ' italic, underline and strikeout toggles below work the same way.
+                    ' Only the one style is toggled, and any other style already on the selection
+                    ' stays: bold on italic text gives bold italic. The italic, underline and
+                    ' strikeout toggles below work the same way.
                     textb.SelectionFont = New Font(
                        currentFont.FontFamily,
                        currentFont.Size,
@@ -232,9 +237,9 @@ Partial Public Class main
                     Dim currentFont As System.Drawing.Font = textb.SelectionFont
                     Dim newFontStyle As System.Drawing.FontStyle
                     If textb.SelectionFont.italic = True Then
-                        newFontStyle = FontStyle.Regular
+                        newFontStyle = currentFont.Style And Not FontStyle.Italic
                     Else
-                        newFontStyle = FontStyle.Italic
+                        newFontStyle = currentFont.Style Or FontStyle.Italic
                     End If
                     textb.SelectionFont = New Font(
                        currentFont.FontFamily,
@@ -253,9 +258,9 @@ Partial Public Class main
                     Dim currentFont As System.Drawing.Font = textb.SelectionFont
                     Dim newFontStyle As System.Drawing.FontStyle
                     If textb.SelectionFont.underline = True Then
-                        newFontStyle = FontStyle.Regular
+                        newFontStyle = currentFont.Style And Not FontStyle.Underline
                     Else
-                        newFontStyle = FontStyle.Underline
+                        newFontStyle = currentFont.Style Or FontStyle.Underline
                     End If
                     textb.SelectionFont = New Font(
                        currentFont.FontFamily,
@@ -274,9 +279,9 @@ Partial Public Class main
                     Dim currentFont As System.Drawing.Font = textb.SelectionFont
                     Dim newFontStyle As System.Drawing.FontStyle
                     If textb.SelectionFont.Strikeout = True Then
-                        newFontStyle = FontStyle.Regular
+                        newFontStyle = currentFont.Style And Not FontStyle.Strikeout
                     Else
-                        newFontStyle = FontStyle.Strikeout
+                        newFontStyle = currentFont.Style Or FontStyle.Strikeout
                     End If
                     textb.SelectionFont = New Font(
                        currentFont.FontFamily,
@@ -368,11 +373,16 @@ Partial Public Class main
         For Each textb As Object In Cpanel.SelectedTab.Controls
             If TypeOf textb Is RichTextBoxPrintCtrl = True Then
                 Try
-                    ' String.Replace throws on an empty search string, so an empty original box
-                    ' leaves the text unchanged. Every match is replaced, case-sensitively.
-                    ' Assigning Text replaces the whole content with plain text, so existing rich
-                    ' formatting is lost.
-                    textb.text = textb.Text.Replace(tool_replace_original.Text, tool_replace_new.Text)
+                    ' An empty original box leaves the text unchanged. Every match is replaced,
+                    ' case-sensitively, through the selection, so the rich formatting around the
+                    ' matches stays. InStr is 1-based and returns 0 when there is no match.
+                    Dim at As Integer = 0
+                    If tool_replace_original.Text <> "" Then at = InStr(1, textb.Text, tool_replace_original.Text, CompareMethod.Binary)
+                    Do While at > 0
+                        textb.Select(at - 1, tool_replace_original.Text.Length)
+                        textb.SelectedText = tool_replace_new.Text
+                        at = InStr(at + tool_replace_new.Text.Length, textb.Text, tool_replace_original.Text, CompareMethod.Binary)
+                    Loop
                 Catch ex As Exception
                 End Try
             End If

@@ -21,6 +21,7 @@ Partial Public Class main
             Dim xn As XmlNode
             Dim xd As New XmlDocument
             xd.Load(xtr)
+            OpenText.Close()
 
             ' Only the first Options/General element is read. If it, or any child asked for below,
             ' is missing, the Nothing result throws and the catch shows one message. Settings
@@ -169,7 +170,6 @@ Partial Public Class main
             End If
 
 
-            OpenText.Close()
         Catch ex As Exception
             MsgBox("Error while loading settings from xml file", MsgBoxStyle.Critical)
         End Try
@@ -592,8 +592,9 @@ Partial Public Class main
     Private Sub tools_zoom_out_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_Tools_zoom_out.Click
         For Each c As Object In Me.Cpanel.SelectedTab.Controls
             If TypeOf c Is RichTextBoxPrintCtrl Then
-                ' Each step removes 0.25: 1.0 becomes 0.75, then 0.5.
-                c.ZoomFactor = c.ZoomFactor - 0.25
+                ' Each step removes 0.25: 1.0 becomes 0.75, then 0.5, down to 0.25, as a zoom of 0
+                ' is refused by the editor.
+                If c.ZoomFactor > 0.25 Then c.ZoomFactor = c.ZoomFactor - 0.25
             End If
         Next
     End Sub
@@ -608,9 +609,8 @@ Partial Public Class main
     End Sub
 
     Private Sub DecreseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_Tools_Opacity_decrese.Click
-        ' Each step removes 0.25, so four steps down from 1 reach 0, where the window is fully
-        ' transparent.
-        Me.Opacity = Me.Opacity - 0.25
+        ' Each step removes 0.25, down to 0.25, so the window never turns fully transparent.
+        If Me.Opacity > 0.25 Then Me.Opacity = Me.Opacity - 0.25
     End Sub
 
     Private Sub ReloadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_File_Reload.Click

@@ -23,9 +23,10 @@ Partial Public Class main
                                     ' folder. It is set before LoadFile runs, so a failed load
                                     ' still leaves the new caption.
                                     Cpanel.SelectedTab.Text = My.Computer.FileSystem.GetFileInfo(tmp).Name
-                                    Dim additional As String = System.IO.Path.GetExtension(tmp)
-                                    ' Only the extension ".rtf" is read as rich text; every other
-                                    ' extension, and a file with none, is loaded as plain text.
+                                    Dim additional As String = System.IO.Path.GetExtension(tmp).ToLower
+                                    ' Only the extension ".rtf", in any case, is read as rich text;
+                                    ' every other extension, and a file with none, is loaded as
+                                    ' plain text.
                                     Select Case additional
                                         Case ".rtf"
                                             ertb.LoadFile(tmp, RichTextBoxStreamType.RichText)
@@ -101,6 +102,7 @@ Partial Public Class main
                 Dim xmlNodes As XmlNodeList
                 Dim xmlDoc As New XmlDocument
                 xmlDoc.Load(reader)
+                streamerReader.Close()
                 ' The root element must be spelled "Lanquage" in the language file, and only the
                 ' first Menu element under it is read.
                 xmlNodes = xmlDoc.SelectNodes("Lanquage/Menu")

@@ -733,7 +733,7 @@ Partial Class main
         Me.Menu_Edit_Paste.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.Menu_Edit_Paste.Image = My.Resources.Resources.page_white_paste
         Me.Menu_Edit_Paste.Name = "Menu_Edit_Paste"
-        Me.Menu_Edit_Paste.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.P), System.Windows.Forms.Keys)
+        Me.Menu_Edit_Paste.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.V), System.Windows.Forms.Keys)
         Me.Menu_Edit_Paste.Size = New System.Drawing.Size(201, 22)
         Me.Menu_Edit_Paste.Text = "Paste"
         '

@@ -166,8 +166,8 @@ End Class
 ''' <summary>
 ''' Answers the modal windows that a step opens, as a user would: a message box gets the next of
 ''' the queued answers (No once they run out) and its text is kept in Seen; a file dialog gets
-''' FileName typed in and its Open/Save button clicked; any other dialog is handed to OnForm
-''' and then closed with OK.
+''' FileName typed in and its Open/Save button clicked, or with no FileName is cancelled; any
+''' other dialog is handed to OnForm and then closed with OK.
 ''' </summary>
 Public Class Prompts
     Implements IDisposable
@@ -202,6 +202,8 @@ Public Class Prompts
             If f.GetType().Name = "MessageBoxForm" Then
                 Seen.Add(CStr(Field(f, "msgbox_text")))
                 f.DialogResult = If(answers.Count > 0, answers.Dequeue(), DialogResult.No)
+            ElseIf TypeOf dialog Is FileDialog AndAlso FileName Is Nothing Then
+                CType(Field(dialog, "cancelButton"), Button).PerformClick()
             ElseIf TypeOf dialog Is FileDialog Then
                 CType(Field(dialog, "fileNameComboBox"), Control).Text = FileName
                 CType(Field(dialog, "openSaveButton"), Button).PerformClick()

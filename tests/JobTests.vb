@@ -74,6 +74,15 @@ Public Class JobTests
         Form.Menu_File_Save.PerformClick()
         Assert.Equal("changed", IO.File.ReadAllText(file))
         Assert.Equal("a.txt", Form.Cpanel.SelectedTab.Text)
+        ' With the file gone from the disk, Save asks for a name.
+        IO.File.Delete(file)
+        Editor().Text = "again"
+        Dim other As String = Path.Combine(Root, "b.txt")
+        Using p As New Prompts() With {.FileName = other}
+            Form.Menu_File_Save.PerformClick()
+        End Using
+        Assert.Equal("again", IO.File.ReadAllText(other))
+        Assert.Equal("b.txt", Form.Cpanel.SelectedTab.Text)
     End Sub
 
     <Fact>
@@ -192,6 +201,10 @@ Public Class JobTests
         Form.Menu_File_New.PerformClick()
         Form.Menu_Edit_Paste.PerformClick()
         Assert.Equal("clip", Editor().Text.TrimEnd())
+        ' Ctrl+V pressed in the editor, as the window hands a command key to its menu.
+        Dim key As Message = Message.Create(Editor().Handle, &H100, New IntPtr(Keys.V), IntPtr.Zero)
+        Assert.True(CBool(GetType(Form).GetMethod("ProcessCmdKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Form, {key, Keys.Control Or Keys.V})))
+        Assert.Equal("clipclip", Editor().Text.TrimEnd())
         Form.text_selectall.PerformClick()
         Form.Menu_Edit_Cut.PerformClick()
         Assert.Equal("", Editor().Text)
@@ -222,6 +235,15 @@ Public Class JobTests
         Form.tool_replace_new.Text = "xy"
         Form.tool_replace_replace.PerformClick()
         Assert.Equal("xy-b-xy", Editor().Text)
+        ' The formatting of the rest of the text stays.
+        Editor().Select(3, 1)
+        Editor().SelectionFont = New Font(Editor().Font, FontStyle.Bold)
+        Form.tool_replace_original.Text = "xy"
+        Form.tool_replace_new.Text = "a"
+        Form.tool_replace_replace.PerformClick()
+        Assert.Equal("a-b-a", Editor().Text)
+        Editor().Select(2, 1)
+        Assert.True(Editor().SelectionFont.Bold)
     End Sub
 
     <Fact>
@@ -359,6 +381,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub Job23_FileAssociationsGoToTheRegistry()
+        Dim start As String = Environment.CurrentDirectory
         Using p As New Prompts() With {.OnForm = Sub(f)
                                                      Dim o As Options = CType(f, Options)
                                                      Dim page As Control = o.ext_add
@@ -370,12 +393,15 @@ Public Class JobTests
                                                      o.ext_add.PerformClick()
                                                      o.ext_save.PerformClick()
                                                  End Sub}
+            ' From another working folder, the program still registers itself in its own folder.
+            Environment.CurrentDirectory = Root
             Form.Menu_Tools_Settings.PerformClick()
         End Using
         Try
             Assert.Equal("NotepadX.exe", Registry.ClassesRoot.OpenSubKey(".npxtest").GetValue(""))
-            Assert.Contains("Notepad X.exe", CStr(Registry.ClassesRoot.OpenSubKey("NotepadX.exe\shell\open\command").GetValue("")))
+            Assert.Contains(Path.GetDirectoryName(GetType(main).Assembly.Location) & "\Notepad X.exe", CStr(Registry.ClassesRoot.OpenSubKey("NotepadX.exe\shell\open\command").GetValue("")))
         Finally
+            Environment.CurrentDirectory = start
             Registry.ClassesRoot.DeleteSubKeyTree(".npxtest", False)
         End Try
     End Sub
@@ -418,6 +444,8 @@ Public Class JobTests
         Form.rtf_size.Text = "20"
         Editor().Select(6, 5)
         Assert.False(Form.rtf_bold.Checked)
+        ' From a selection over both fonts, which has no SelectionFont.
+        Editor().Select(0, 11)
         Editor().Select(0, 5)
         Assert.True(Editor().SelectionFont.Bold)
         Assert.Equal(20.0F, Editor().SelectionFont.SizeInPoints)
@@ -487,6 +515,10 @@ Public Class JobTests
         Form.Menu_Tools_zoom_out.PerformClick()
         Form.Menu_Tools_zoom_out.PerformClick()
         Assert.Equal(0.75F, Editor().ZoomFactor)
+        For i As Integer = 1 To 3
+            Form.Menu_Tools_zoom_out.PerformClick()
+        Next
+        Assert.Equal(0.25F, Editor().ZoomFactor)
         Form.Menu_Tools_zoom_Normal.PerformClick()
         Assert.Equal(1.0F, Editor().ZoomFactor)
     End Sub
@@ -555,6 +587,13 @@ Public Class JobTests
             Assert.Equal("dropped text", Editor().Text)
         Next
         Assert.Equal(5, Form.Cpanel.TabCount)
+        ' Two files dropped at once open in a tab each, and the next edit marks the tab.
+        Dim other As String = NewFile("other.txt", "other text")
+        Raise(Editor(), "OnDragDrop", New DragEventArgs(New DataObject(DataFormats.FileDrop, {file, other}), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
+        Assert.Equal({"dropped.txt", "other.txt"}, {Form.Cpanel.TabPages(5).Text, Form.Cpanel.TabPages(6).Text})
+        Assert.Equal("other text", Editor().Text)
+        Editor().Text = "edited"
+        Assert.Equal("other.txt*", Form.Cpanel.SelectedTab.Text)
     End Sub
 
     <Fact>

@@ -254,5 +254,12 @@ Public Class RuleTests
         End Using
         Assert.Equal(1, Form.Cpanel.TabCount)
         Assert.Equal("new", IO.File.ReadAllText(file))
+        ' Yes on a new document, and the save dialog cancelled: the tab stays, marked.
+        Editor().Text = "unsaved"
+        Using p As New Prompts(DialogResult.Yes)
+            Form.contex_close.PerformClick()
+        End Using
+        Assert.Equal("unsaved", Editor().Text)
+        Assert.Equal("Document 1*", Form.Cpanel.SelectedTab.Text)
     End Sub
 End Class
