@@ -26,7 +26,7 @@ Public Class About
     Dim gradiantStep As Integer = 5
     Dim c1 As Color = Nothing
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TEXTeffect.Tick
+    Private Sub TEXTeffect_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TEXTeffect.Tick
         Dim g As Graphics = Me.CreateGraphics()
         Dim fnt As New Font("Microsoft Sans Serif", 35, FontStyle.Bold, GraphicsUnit.Point)
         Dim s As String = "Notepad X"
@@ -70,7 +70,7 @@ Public Class About
 
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _donate.Click
+    Private Sub _donate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _donate.Click
         Try
             Dim Foo As System.Diagnostics.Process = System.Diagnostics.Process.Start("http://donate.example/index.php?group_id=1")
         Catch ex As Exception

@@ -119,7 +119,7 @@ Public Class Options
         Else
             ' Silent mode: a bad file selects English without a message. A missing file exits
             ' early and leaves no item selected, so save then writes "en".
-            hash(My.Settings.Language, 0)
+            load_language(My.Settings.Language, 0)
         End If
     End Sub
 
@@ -171,7 +171,7 @@ Public Class Options
         End If
     End Sub
 
-    Private Sub GroupBox4_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _preview.Enter
+    Private Sub _preview_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _preview.Enter
 
     End Sub
 
@@ -197,7 +197,7 @@ Public Class Options
     ''' A soft value of 1 reports errors in a message box, which fits a user browse. Any other value
     ''' falls back to English silently.
     ''' </summary>
-    Private Sub hash(ByVal file, ByVal soft)
+    Private Sub load_language(ByVal file, ByVal soft)
         Dim err As Boolean
         Dim streadr As System.IO.StreamReader = Nothing
         Try
@@ -252,7 +252,7 @@ Public Class Options
         open.InitialDirectory = My.Application.Info.DirectoryPath
 
         If open.ShowDialog = Windows.Forms.DialogResult.OK Then
-            hash(open.FileName, 1)
+            load_language(open.FileName, 1)
         End If
 
     End Sub
@@ -261,9 +261,9 @@ Public Class Options
 
     End Sub
     Sub make_reg()
-        ' The command is the executable path and %1, each wrapped in main.ii.Text. It uses the
-        ' folder that holds the program, whatever the working directory is.
-        Dim s As String = main.ii.Text & My.Application.Info.DirectoryPath & "\Notepad X.exe" & main.ii.Text & main.ii.Text & "%1" & main.ii.Text
+        ' The command is the executable path and %1, each wrapped in main.quote_char.Text. It uses
+        ' the folder that holds the program, whatever the working directory is.
+        Dim s As String = main.quote_char.Text & My.Application.Info.DirectoryPath & "\Notepad X.exe" & main.quote_char.Text & main.quote_char.Text & "%1" & main.quote_char.Text
         My.Computer.Registry.ClassesRoot.CreateSubKey("NotepadX.exe").CreateSubKey("shell").CreateSubKey("open").CreateSubKey("command").SetValue("", s)
         s = My.Application.Info.DirectoryPath & "\NotepadX.exe"
         My.Computer.Registry.ClassesRoot.CreateSubKey("NotepadX.exe").CreateSubKey("DefaultIcon").SetValue("", My.Application.Info.DirectoryPath & "\Notepad X.exe")
@@ -273,7 +273,7 @@ Public Class Options
         ' first.
         My.Computer.Registry.ClassesRoot.CreateSubKey(ext.ToString).SetValue("", "NotepadX.exe")
     End Sub
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ext_add.Click
+    Private Sub ext_add_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ext_add.Click
         ' The mask allows a dot and up to ten letters or digits. The check needs the dot plus at
         ' least one character. Duplicates are kept, and saving one twice rewrites the same key.
         If newExt.Text.Length >= 2 Then

@@ -44,7 +44,7 @@ Partial Class main
     Friend WithEvents ToolStripSeparator36 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents Menu_Tools_Opacity_increse As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Menu_Tools_Opacity_decrese As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ii As System.Windows.Forms.TextBox
+    Friend WithEvents quote_char As System.Windows.Forms.TextBox
     Friend WithEvents Menu_File_Reload As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Menu_Tabs_New As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Menu_Tabs_Save As System.Windows.Forms.ToolStripMenuItem

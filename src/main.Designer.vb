@@ -17,7 +17,7 @@ Partial Class main
         Me.contex_rename = New System.Windows.Forms.ToolStripMenuItem
         Me.contex_close = New System.Windows.Forms.ToolStripMenuItem
         Me.TAB_images = New System.Windows.Forms.ImageList(Me.components)
-        Me.ii = New System.Windows.Forms.TextBox
+        Me.quote_char = New System.Windows.Forms.TextBox
         Me.main_toolbox = New System.Windows.Forms.ToolStrip
         Me.tool_new = New System.Windows.Forms.ToolStripButton
         Me.ToolStripSeparator30 = New System.Windows.Forms.ToolStripSeparator
@@ -242,7 +242,7 @@ Partial Class main
         Me.text_selectall = New System.Windows.Forms.ToolStripMenuItem
         Me.trayIcon = New System.Windows.Forms.NotifyIcon(Me.components)
         Me.Tray_menu = New System.Windows.Forms.ContextMenuStrip(Me.components)
-        Me.EToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.tray_showhide = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator39 = New System.Windows.Forms.ToolStripSeparator
         Me.tray_new = New System.Windows.Forms.ToolStripMenuItem
         Me.tray_open = New System.Windows.Forms.ToolStripMenuItem
@@ -340,14 +340,14 @@ Partial Class main
         Me.TAB_images.TransparentColor = System.Drawing.Color.Transparent
         Me.TAB_images.Images.SetKeyName(0, "page_white_text1.png")
         '
-        'ii
+        'quote_char
         '
-        Me.ii.Location = New System.Drawing.Point(418, 12)
-        Me.ii.Name = "ii"
-        Me.ii.Size = New System.Drawing.Size(17, 20)
-        Me.ii.TabIndex = 7
-        Me.ii.Text = """"
-        Me.ii.Visible = False
+        Me.quote_char.Location = New System.Drawing.Point(418, 12)
+        Me.quote_char.Name = "quote_char"
+        Me.quote_char.Size = New System.Drawing.Size(17, 20)
+        Me.quote_char.TabIndex = 7
+        Me.quote_char.Text = """"
+        Me.quote_char.Visible = False
         '
         'main_toolbox
         '
@@ -2022,16 +2022,16 @@ Partial Class main
         '
         'Tray_menu
         '
-        Me.Tray_menu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.EToolStripMenuItem, Me.ToolStripSeparator39, Me.tray_new, Me.tray_open, Me.ToolStripSeparator40, Me.tray_exit})
+        Me.Tray_menu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tray_showhide, Me.ToolStripSeparator39, Me.tray_new, Me.tray_open, Me.ToolStripSeparator40, Me.tray_exit})
         Me.Tray_menu.Name = "Tray_menu"
         Me.Tray_menu.Size = New System.Drawing.Size(136, 104)
         '
-        'EToolStripMenuItem
+        'tray_showhide
         '
-        Me.EToolStripMenuItem.Image = My.Resources.Resources.picture_empty
-        Me.EToolStripMenuItem.Name = "EToolStripMenuItem"
-        Me.EToolStripMenuItem.Size = New System.Drawing.Size(135, 22)
-        Me.EToolStripMenuItem.Text = "Show/Hide"
+        Me.tray_showhide.Image = My.Resources.Resources.picture_empty
+        Me.tray_showhide.Name = "tray_showhide"
+        Me.tray_showhide.Size = New System.Drawing.Size(135, 22)
+        Me.tray_showhide.Text = "Show/Hide"
         '
         'ToolStripSeparator39
         '
@@ -2072,7 +2072,7 @@ Partial Class main
         Me.ClientSize = New System.Drawing.Size(486, 274)
         Me.Controls.Add(Me.tool_replace)
         Me.Controls.Add(Me.tool_find)
-        Me.Controls.Add(Me.ii)
+        Me.Controls.Add(Me.quote_char)
         Me.Controls.Add(Me.tool_rename)
         Me.Controls.Add(Me.Cpanel)
         Me.Controls.Add(Me.tool_rtf)

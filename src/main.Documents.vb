@@ -285,8 +285,8 @@ Partial Public Class main
         End If
 
 
-        AddHandler txtbox.DragEnter, AddressOf Me.lstTarget_DragEnter
-        AddHandler txtbox.DragDrop, AddressOf Me.lstTarget_DragDrop
+        AddHandler txtbox.DragEnter, AddressOf Me.files_DragEnter
+        AddHandler txtbox.DragDrop, AddressOf Me.files_DragDrop
         AddHandler txtbox.TextChanged, AddressOf RTB_TextChanged
         AddHandler txtbox.SelectionChanged, AddressOf rtb_selchang
         N += 1
@@ -319,7 +319,7 @@ Partial Public Class main
     End Sub
 #End Region
 #Region "open files droppped int"
-    Private Sub lstTarget_DragEnter(ByVal sender As Object, ByVal e As DragEventArgs)
+    Private Sub files_DragEnter(ByVal sender As Object, ByVal e As DragEventArgs)
 
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             ' Allow drop if a file is dragged onto the control
@@ -330,7 +330,7 @@ Partial Public Class main
         End If
 
     End Sub
-    Private Sub lstTarget_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
+    Private Sub files_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
         ' Each dropped file gets a tab of its own: a text or rtf file is loaded into it, and an
         ' image is pasted into it.
         For Each DragFileName As String In e.Data.GetData(DataFormats.FileDrop)

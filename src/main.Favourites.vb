@@ -6,9 +6,9 @@ Imports System.Drawing.Printing
 Partial Public Class main
     Inherits System.Windows.Forms.Form
 
-#Region "               "
+#Region "Favourites, recent files and Notepad.xml"
 
-#Region "varibofdf`gs"
+#Region "Variables"
 
 #End Region
 

@@ -393,7 +393,7 @@ Partial Public Class main
     Private Sub s_9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles s_9.Click
         selecttab(8)
     End Sub
-    Private Sub EToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EToolStripMenuItem.Click
+    Private Sub tray_showhide_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tray_showhide.Click
         Me.Visible = Not Me.Visible
     End Sub
     Private Sub OpenToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tray_open.Click
@@ -402,7 +402,7 @@ Partial Public Class main
     Private Sub NewToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tray_new.Click
         newtab()
     End Sub
-    Private Sub SacToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tray_exit.Click
+    Private Sub tray_exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tray_exit.Click
         close_me()
     End Sub
     Private Sub Menu_Tabs_Show_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_Tabs_Show.Click

@@ -115,7 +115,7 @@ Partial Public Class main
     ''' soft picks the failure handling: 1 shows the error and falls back to "en", 0 falls back to
     ''' "en" silently, and any other value shows the error but keeps the chosen language.
     ''' </summary>
-    Private Sub hash(ByVal file, ByVal soft)
+    Private Sub load_language(ByVal file, ByVal soft)
         Dim sr As System.IO.StreamReader = Nothing
         Try
             If My.Computer.FileSystem.FileExists(file.ToString) Then
@@ -158,17 +158,17 @@ Partial Public Class main
         ' file.
         If My.Settings.Language = "en" Then
         Else
-            hash(My.Settings.Language, 0)
+            load_language(My.Settings.Language, 0)
         End If
         Do_load_rec()
         Do_load_fav()
         loadColors()
         Try
-            ' The command line is cut at every occurrence of ii.Text; an upper bound of 0 means it
-            ' was not found and an upper bound of 4 means five parts, with the file path taken
-            ' from the fourth part (index 3). Any other count, or any exception here, opens an
-            ' empty tab instead.
-            Dim STR() As String = Split(Environment.CommandLine, ii.Text)
+            ' The command line is cut at every occurrence of quote_char.Text; an upper bound of 0
+            ' means it was not found and an upper bound of 4 means five parts, with the file path
+            ' taken from the fourth part (index 3). Any other count, or any exception here, opens
+            ' an empty tab instead.
+            Dim STR() As String = Split(Environment.CommandLine, quote_char.Text)
             If STR.GetUpperBound(0) = 0 Then
                 newtab()
             ElseIf STR.GetUpperBound(0) = 4 Then
@@ -201,12 +201,12 @@ Partial Public Class main
         Cpanel.AllowDrop = True
         Me.AllowDrop = True
         main_toolbox.AllowDrop = True
-        AddHandler Cpanel.DragEnter, New DragEventHandler(AddressOf lstTarget_DragEnter)
-        AddHandler Cpanel.DragDrop, New DragEventHandler(AddressOf lstTarget_DragDrop)
-        AddHandler Me.DragEnter, New DragEventHandler(AddressOf lstTarget_DragEnter)
-        AddHandler Me.DragDrop, New DragEventHandler(AddressOf lstTarget_DragDrop)
-        AddHandler main_toolbox.DragEnter, New DragEventHandler(AddressOf lstTarget_DragEnter)
-        AddHandler main_toolbox.DragDrop, New DragEventHandler(AddressOf lstTarget_DragDrop)
+        AddHandler Cpanel.DragEnter, New DragEventHandler(AddressOf files_DragEnter)
+        AddHandler Cpanel.DragDrop, New DragEventHandler(AddressOf files_DragDrop)
+        AddHandler Me.DragEnter, New DragEventHandler(AddressOf files_DragEnter)
+        AddHandler Me.DragDrop, New DragEventHandler(AddressOf files_DragDrop)
+        AddHandler main_toolbox.DragEnter, New DragEventHandler(AddressOf files_DragEnter)
+        AddHandler main_toolbox.DragDrop, New DragEventHandler(AddressOf files_DragDrop)
 
         If My.Settings.opt_tray = True Then
             trayIcon.Visible = True

@@ -241,7 +241,7 @@ Partial Public Class main
 
     End Sub
 
-    Private Sub ToolStripButton13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tool_undo.Click
+    Private Sub tool_undo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tool_undo.Click
         Undo()
     End Sub
 
@@ -253,7 +253,7 @@ Partial Public Class main
         End If
     End Sub
 
-    Private Sub ToolStripButton15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bb_i.Click
+    Private Sub bb_i_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bb_i.Click
         bb_code("i")
     End Sub
 
@@ -544,7 +544,7 @@ Partial Public Class main
     ''' <summary>
     ''' This brings the menu back and hides the main toolbar, but tool_display itself stays visible.
     ''' </summary>
-    Private Sub ToolStripButton14_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tool_display.Click
+    Private Sub tool_display_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tool_display.Click
         tool_rtf.Visible = False
         tool_wiki.Visible = False
         tool_bb.Visible = False

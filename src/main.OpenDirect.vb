@@ -32,9 +32,9 @@ Partial Public Class main
 
                     ElseIf check = ".nxt" Then
                         If MessageBox.Show("You have opened an .nxt translation file" & vbCr & " Do you want to load the translation from this file ?", "Translation file", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
-                            ' On Yes the file is handed to hash and never loaded into the tab, so
-                            ' the new tab stays empty.
-                            hash(tmp, 3)
+                            ' On Yes the file is handed to load_language and never loaded into the tab,
+                            ' so the new tab stays empty.
+                            load_language(tmp, 3)
                         Else
                             ctrl.LoadFile(tmp, RichTextBoxStreamType.PlainText)
                         End If

@@ -94,7 +94,7 @@ Partial Public Class main
 
     End Sub
 
-    Private Sub ToolStripButton12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles w_i.Click
+    Private Sub w_i_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles w_i.Click
         wiki_code("Italics-->")
     End Sub
 
@@ -110,7 +110,7 @@ Partial Public Class main
     ''' Unlike wiki_code2, no label is added, and an empty selection gets "[[Image:]]" with no
     ''' space.
     ''' </summary>
-    Private Sub ToolStripButton28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles w_image.Click
+    Private Sub w_image_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles w_image.Click
         For Each ctrl In Cpanel.SelectedTab.Controls
             If TypeOf (ctrl) Is RichTextBoxPrintCtrl Then
                 If ctrl.SelectedText = "" Then
@@ -177,9 +177,9 @@ Partial Public Class main
                 ' SizeInPoints keeps the box in points whatever unit the font uses. The box only
                 ' shows the size here: setting a font at a bare caret past a line end breaks Mono's
                 ' caret, and the next key then ends the program.
-                RemoveHandler rtf_size.TextChanged, AddressOf rtf_size_Click
+                RemoveHandler rtf_size.TextChanged, AddressOf rtf_size_TextChanged
                 rtf_size.Text = ctrl.SelectionFont.SizeInPoints
-                AddHandler rtf_size.TextChanged, AddressOf rtf_size_Click
+                AddHandler rtf_size.TextChanged, AddressOf rtf_size_TextChanged
 
             End If
         Next
@@ -188,10 +188,10 @@ Partial Public Class main
 
 
     ''' <summary>
-    ''' Runs on every change to the box text, not on click, but for the assignment in RefreshBB.
-    ''' That includes each typed keystroke, so typing "14" applies size 1 first and then 14.
+    ''' Runs on every change to the box text, but for the assignment in RefreshBB. That includes
+    ''' each typed keystroke, so typing "14" applies size 1 first and then 14.
     ''' </summary>
-    Private Sub rtf_size_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rtf_size.TextChanged
+    Private Sub rtf_size_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rtf_size.TextChanged
         ' IsNumeric guards Single.Parse, so text such as "" or "abc" leaves the font unchanged.
         If IsNumeric(rtf_size.Text) = True Then
             For Each ctrl In Cpanel.SelectedTab.Controls

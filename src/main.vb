@@ -32,7 +32,7 @@ Partial Public Class main
     Friend WithEvents tray_new As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents tray_open As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents tray_exit As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents EToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tray_showhide As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator39 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolStripSeparator40 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents Menu_Tabs_Show As System.Windows.Forms.ToolStripMenuItem

@@ -599,9 +599,9 @@ Public Class JobTests
     <Fact>
     Public Sub Job35_TrayIconMenu()
         Assert.True(Form.trayIcon.Visible)
-        Form.EToolStripMenuItem.PerformClick()
+        Form.tray_showhide.PerformClick()
         Assert.False(Form.Visible)
-        Form.EToolStripMenuItem.PerformClick()
+        Form.tray_showhide.PerformClick()
         Assert.True(Form.Visible)
         Form.tray_new.PerformClick()
         Assert.Equal(2, Form.Cpanel.TabCount)

@@ -180,12 +180,12 @@ Public Class RuleTests
     End Sub
 
     <Fact>
-    Public Sub Hash_SoftModesReportAndFallBack()
+    Public Sub LoadLanguage_SoftModesReportAndFallBack()
         Dim broken As String = NewFile("broken.xml", "<Lanquage><Menu>")
         For Each mode As Object() In {New Object() {1, 1, "en"}, New Object() {0, 0, "en"}, New Object() {3, 1, "chosen"}}
             Settings.Language = "chosen"
             Using p As New Prompts()
-                CallMain("hash", broken, mode(0))
+                CallMain("load_language", broken, mode(0))
                 Assert.Equal(mode(1), p.Seen.Count)
             End Using
             Assert.Equal(mode(2), Settings.Language)
