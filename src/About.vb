@@ -33,10 +33,9 @@ Public Class About
         Dim renderSize As New SizeF(g.MeasureString(s, fnt))
         Dim stringLocation As PointF = New PointF(5, 5)
         Dim p1 As PointF = New PointF(0, 0)
-        Dim almost As Integer = currentGradientShift
         ' Y stays 100, so the two gradient points never coincide, which LinearGradientBrush would
         ' reject.
-        Dim p2 As PointF = New PointF(CSng(almost), 100)
+        Dim p2 As PointF = New PointF(currentGradientShift, 100)
         Dim b1 As System.Drawing.Drawing2D.LinearGradientBrush
         b1 = New System.Drawing.Drawing2D.LinearGradientBrush(p1, p2, c1, System.Drawing.Color.WhiteSmoke)
         g.DrawString(s, fnt, b1, stringLocation)
@@ -72,7 +71,7 @@ Public Class About
 
     Private Sub _donate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _donate.Click
         Try
-            Dim Foo As System.Diagnostics.Process = System.Diagnostics.Process.Start("http://donate.example/index.php?group_id=1")
+            System.Diagnostics.Process.Start("http://donate.example/index.php?group_id=1")
         Catch ex As Exception
         End Try
 
@@ -80,7 +79,7 @@ Public Class About
 
     Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
         Try
-            Dim Foo As System.Diagnostics.Process = System.Diagnostics.Process.Start("http://project-site.example/")
+            System.Diagnostics.Process.Start("http://project-site.example/")
         Catch ex As Exception
 
         End Try

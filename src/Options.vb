@@ -2,7 +2,6 @@ Imports System.Windows.Forms
 Public Class Options
     Dim tmpnewlang As String
     Dim newlang As String
-    Dim tmpload As String
     ''' <summary>
     ''' Every close of the window saves all settings; there is no path that discards changes.
     ''' </summary>
@@ -198,7 +197,6 @@ Public Class Options
     ''' falls back to English silently.
     ''' </summary>
     Private Sub load_language(ByVal file, ByVal soft)
-        Dim err As Boolean
         Dim streadr As System.IO.StreamReader = Nothing
         Try
 
@@ -211,17 +209,16 @@ Public Class Options
             Dim xmltextr As New Xml.XmlTextReader(streadr)
             xmltextr.XmlResolver = Nothing
 
-            Dim xamldoc As New Xml.XmlDocument
-            xamldoc.XmlResolver = Nothing
-            xamldoc.Load(xmltextr)
+            Dim xmldoc As New Xml.XmlDocument
+            xmldoc.XmlResolver = Nothing
+            xmldoc.Load(xmltextr)
             Dim nodes As Xml.XmlNodeList
 
             ' The root element must match this path exactly, spelling included, or Item(0) throws.
-            nodes = xamldoc.SelectNodes("Lanquage/General")
+            nodes = xmldoc.SelectNodes("Lanquage/General")
             newlang = nodes.Item(0).SelectSingleNode("LanguageName").InnerText + " (From file)"
 
             streadr.Close()
-            err = True
             tmpnewlang = file.ToString
 
             ' The list holds at most two items, so loading another file replaces the earlier one.
@@ -235,7 +232,6 @@ Public Class Options
         Catch ex As Exception
             If soft = 1 Then
                 MsgBox("Wrong xml language file! " & ex.ToString, MsgBoxStyle.Critical, "Error")
-                err = False
             Else
                 lang_combo.SelectedIndex = 0
             End If
@@ -283,17 +279,12 @@ Public Class Options
     End Sub
 
     Private Sub ext_remove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ext_remove.Click
-        Dim item As ListViewItem
         If extList.SelectedItems.Count > 0 Then
-            item = extList.SelectedItems.Item(0)
-
             ' Counting down keeps indexes valid while SelectedItems shrinks with each removal.
             For lookup As Integer = extList.SelectedItems.Count To 1 Step -1
 
                 extList.Items.Remove(extList.SelectedItems.Item(lookup - 1))
             Next
-        Else
-            item = Nothing
         End If
     End Sub
 

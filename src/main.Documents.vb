@@ -75,12 +75,11 @@ Partial Public Class main
             If TypeOf c Is RichTextBoxPrintCtrl Then
 
                 Dim curr As Integer
-                ' The value 1 is CompareMethod.Text, which makes the match case-insensitive.
-                Dim cmp As CompareMethod = 1
 
                 ' InStr is 1-based and returns 0 when there is no match. For "bc" in "abcabc" it
-                ' returns 2, so Select starts at 1.
-                curr = InStr(1, c.Text, tool_find_text.Text, cmp)
+                ' returns 2, so Select starts at 1. CompareMethod.Text makes the match
+                ' case-insensitive.
+                curr = InStr(1, c.Text, tool_find_text.Text, CompareMethod.Text)
                 If curr = 0 Then Exit Sub
                 tool_find_next.Enabled = True
                 c.Select(curr - 1, tool_find_text.Text.Length)
@@ -99,9 +98,8 @@ Partial Public Class main
                 ' with "bc" selected at 1 in "abcabc", the search starts at 3, finds 5, and
                 ' selects from 4.
                 curr = c.SelectionStart + 2
-                Dim cmp As CompareMethod = 1
 
-                curr = InStr(curr, c.text, tool_find_text.Text, cmp)
+                curr = InStr(curr, c.text, tool_find_text.Text, CompareMethod.Text)
                 If curr = 0 Then Exit Sub
                 c.Select(curr - 1, tool_find_text.Text.Length)
                 c.ScrollToCaret()
@@ -350,10 +348,9 @@ Partial Public Class main
                         a.text = DragFileName
                     End If
                 Next
-            ElseIf file_ext = ".jpg" OrElse file_ext = ".JPG" OrElse file_ext = ".jpeg" OrElse file_ext = ".JPEG" OrElse file_ext = ".png" OrElse file_ext = ".tiff" OrElse file_ext = ".tga" OrElse file_ext = ".gif" OrElse file_ext = ".jhf" OrElse file_ext = ".bmp" OrElse file_ext = ".tif" Then
-                Dim fileName As String = DragFileName
+            ElseIf file_ext = ".jpg" OrElse file_ext = ".jpeg" OrElse file_ext = ".png" OrElse file_ext = ".tiff" OrElse file_ext = ".tga" OrElse file_ext = ".gif" OrElse file_ext = ".jhf" OrElse file_ext = ".bmp" OrElse file_ext = ".tif" Then
                 Dim myImage As Image
-                myImage = Image.FromFile(fileName)
+                myImage = Image.FromFile(DragFileName)
                 ' The image goes through the clipboard and replaces whatever the clipboard held
                 ' before.
                 Clipboard.SetDataObject(myImage)

@@ -52,9 +52,9 @@ Partial Public Class main
         add_b.Parent = fav_tab
         add_b.CreateControl()
         If My.Settings.Language <> "en" Then
-            fav_tab.Text = CStr(langID(28))
-            rem_b.Text = CStr(langID(29))
-            add_b.Text = CStr(langID(30))
+            fav_tab.Text = langID(28)
+            rem_b.Text = langID(29)
+            add_b.Text = langID(30)
         End If
 
         AddHandler add_b.Click, AddressOf Fav_btn_Add_Click

@@ -320,10 +320,8 @@ Partial Public Class main
         End If
 
         Try
-            Dim pasteImage As String = ofd.FileName
-
-            'copy the image to the clipboard (pasteImage)
-            Dim img As Image = Image.FromFile(pasteImage)
+            'copy the image to the clipboard
+            Dim img As Image = Image.FromFile(ofd.FileName)
 
             ' The image goes in through the clipboard, which replaces whatever the user had copied
             ' before.

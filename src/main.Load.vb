@@ -125,11 +125,9 @@ Partial Public Class main
                 ' fetched while it is parsed.
                 language.XmlResolver = Nothing
                 Dim lng As Xml.XmlDocument = New Xml.XmlDocument
-                Dim lngnode As Xml.XmlNodeList
                 ' The file is parsed once as XML before Read_Language_XML runs. A malformed file
                 ' then throws into the Catch below.
                 lng.Load(language)
-                lngnode = lng.SelectNodes("Lanquage/General")
                 sr.Close()
 
                 Read_Language_XML(file.ToString)
@@ -176,8 +174,7 @@ Partial Public Class main
                 ' An empty path, or one of three characters or fewer, opens nothing.
                 If file = "" Then
                 ElseIf file.Length > 3 Then
-                    Dim A As Boolean = My.Computer.FileSystem.FileExists(file)
-                    If A = True Then
+                    If My.Computer.FileSystem.FileExists(file) Then
                         tmp = file
                         open_direct()
                     ElseIf My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath & "\" & file) = True Then
