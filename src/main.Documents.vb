@@ -294,6 +294,9 @@ Partial Public Class main
 #Region "selected text change"
     Private Sub rtb_selchang(ByVal sender As Object, ByVal e As EventArgs)
 
+        ' Mono keeps the length of the last Select(start, length) after the caret moves, and its
+        ' SelectionFont then fails on an empty line. Setting the length to 0 clears it.
+        If sender.SelectionLength = 0 Then sender.SelectionLength = 0
         RefreshBB()
 
     End Sub

@@ -244,6 +244,11 @@ Public Class JobTests
         Assert.Equal("a-b-a", Editor().Text)
         Editor().Select(2, 1)
         Assert.True(Editor().SelectionFont.Bold)
+        ' After a replace the caret can move to an empty last line.
+        Editor().Text = "xy" & vbLf
+        Form.tool_replace_replace.PerformClick()
+        Editor().SelectionStart = 2
+        Assert.Equal("a" & vbLf, Editor().Text)
     End Sub
 
     <Fact>
