@@ -130,7 +130,15 @@ Partial Public Class main
         ' document only.
         For Each c In Cpanel.SelectedTab.Controls
             If TypeOf c Is RichTextBoxPrintCtrl Then
-                c.paste()
+                ' Mono's rich text paste puts the caret one line too far, and throws when that is past
+                ' the last line of text, after the text is in and before TextChanged; the caret goes
+                ' back to the paste's end and the tab is marked unsaved.
+                Try
+                    c.paste()
+                Catch ex As NullReferenceException
+                    c.Select(c.SelectionStart, 0)
+                    RTB_TextChanged(c, EventArgs.Empty)
+                End Try
             End If
         Next
     End Sub

@@ -208,6 +208,14 @@ Public Class JobTests
         Form.text_selectall.PerformClick()
         Form.Menu_Edit_Cut.PerformClick()
         Assert.Equal("", Editor().Text)
+        ' Rich text pasted at the end of the last line of text, before the empty last line.
+        Editor().Text = "ab" & vbLf
+        Editor().Select(0, 1)
+        Form.Menu_Edit_Copy.PerformClick()
+        Editor().Select(2, 0)
+        Form.Menu_Edit_Paste.PerformClick()
+        Editor().SelectedText = "c"
+        Assert.Equal("abac" & vbLf, Editor().Text)
     End Sub
 
     <Fact>
